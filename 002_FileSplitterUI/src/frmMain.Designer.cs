@@ -4,6 +4,7 @@ using System.Drawing;
 using System.Runtime.CompilerServices;
 using System.Windows.Forms;
 using FileSplitter;
+using Splitter = FileSplitter.Splitter;
 using Microsoft.Win32;
 
 namespace FileSplitterUI
@@ -749,7 +750,7 @@ namespace FileSplitterUI
 				}
 				hitval = hitval + 1;
 				RegistryKey regKey2 = Registry.CurrentUser.OpenSubKey("SOFTWARE\\DsplitM\\EWD\\Swing", RegistryKeyPermissionCheck.ReadWriteSubTree);
-				regKey2.SetValue("Hitval", hitval, RegistryValueKind.String);
+				regKey2.SetValue("Hitval", hitval.ToString(), RegistryValueKind.String);
 				MessageBox.Show("You have used " + hitval.ToString() + " out of your 30 free evaluation Uses.", "Quarevex Swing");
 			}
 		}
