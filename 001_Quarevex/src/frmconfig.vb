@@ -41,6 +41,5 @@ Public Class frmconfig
         recaud.Fields("pics").Value = picEX
         recaud.Update()
         recaud.Close()
-        MsgBox("Configuration Saved!!", MsgBoxStyle.Information)
     End Sub
 End Class
