@@ -898,7 +898,7 @@ Public Class frmlock
                     ' TBLMDATA record below is still deleted, which clears stale entries.
                     If (afole = True) Then 'file exist check
                         'remove lock
-                        If (Me.DataGridView1.Rows(i).Cells(8).Value = "Superhidden") Then
+                        If (Me.DataGridView1.Rows(i).Cells(8).Value = "Hidden") Then
                             Shell("attrib " & Chr(34) & thepath & Chr(34) & " -h -s", AppWinStyle.Hide, True, -1)
                         Else
                             If ftype = "Folder" Then
