@@ -17,6 +17,41 @@ Public Class QuarevexTests
         rs.Close()
     End Function
 
+
+    Private WithEvents answerer As New System.Windows.Forms.Timer With {.Interval = 100}
+    Private answers As New Queue(Of String)
+
+    ''' <summary>Answers the next message boxes in turn, clicking the button of that caption.</summary>
+    Private Sub Answer(ParamArray replies() As String)
+        For Each reply As String In replies
+            answers.Enqueue(reply)
+        Next
+        answerer.Start()
+    End Sub
+
+    Private Sub answerer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles answerer.Tick
+        For Each box As System.Windows.Forms.Form In System.Windows.Forms.Application.OpenForms
+            If box.GetType().Name <> "MessageBoxForm" OrElse answers.Count = 0 Then Continue For
+            Dim reply As String = answers.Dequeue()
+            For Each button As System.Windows.Forms.Control In box.Controls
+                If TypeOf button Is System.Windows.Forms.Button AndAlso button.Text.Replace("&", "") = reply Then
+                    CType(button, System.Windows.Forms.Button).PerformClick()
+                End If
+            Next
+            Return
+        Next
+    End Sub
+
+    ''' <summary>Brings the button's tab, if any, to the front, so that it can be clicked, and clicks it.</summary>
+    Private Sub Click(ByVal button As System.Windows.Forms.Button)
+        Dim c As System.Windows.Forms.Control = button
+        Do Until c Is Nothing OrElse TypeOf c Is System.Windows.Forms.TabPage
+            c = c.Parent
+        Loop
+        If c IsNot Nothing Then CType(c.Parent, System.Windows.Forms.TabControl).SelectedTab = c
+        button.PerformClick()
+    End Sub
+
     <OneTimeSetUp>
     Public Sub FreshDatabase()
         If File.Exists(dbFile) Then File.Delete(dbFile)
@@ -76,5 +111,72 @@ Public Class QuarevexTests
         Dim table As DataTable = taskForm.DataGridView1.DataSource
         Assert.That(table.Rows.Count, Iz.EqualTo(Directory.GetDirectories("/sys/class/net").Length))
         taskForm.Close()
+    End Sub
+
+    <Test>
+    Public Sub LockOnThisDiskSuperhidesAndMassUnlockClearsIt()
+        Dim folder As String = Path.Combine(Path.GetTempPath(), "qlock-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(folder)
+        Dim lockForm As New frmlock()
+        lockForm.Show()
+        FILE2BLCKTYPE = "Folder"
+        lockForm.TextBox1.Text = folder
+        Answer("OK", "Yes", "OK", "OK")
+        Click(lockForm.Button1)
+        Assert.That(Run("attrib " & folder), Iz.EqualTo("H S     " & folder))
+        Assert.That(lockForm.DataGridView1.RowCount, Iz.EqualTo(1))
+        Assert.That(lockForm.DataGridView1.Rows(0).Cells(8).Value, Iz.EqualTo("Hidden"))
+        Assert.That(lockForm.txtlog.Text, Does.StartWith("Superhidden : " & folder))
+
+        lockForm.DataGridView1.Rows(0).Cells(0).Value = 1
+        Answer("OK")
+        Click(lockForm.Button4)
+        Assert.That(Run("attrib " & folder), Iz.EqualTo("        " & folder))
+        Assert.That(Rows("TBLMDATA"), Iz.EqualTo(0))
+        lockForm.Close()
+        Directory.Delete(folder)
+    End Sub
+
+    Private Shared Function Run(ByVal command As String) As String
+        Dim p As Process = Process.Start(New ProcessStartInfo("sh", "-c '" & command & "'") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Run = p.StandardOutput.ReadToEnd().TrimEnd()
+        p.WaitForExit()
+    End Function
+
+    <Test>
+    Public Sub InternetLockSearchesBlocksAndWritesTheHostsFile()
+        Dim server As Process = Process.Start(New ProcessStartInfo("python3", Path.Combine(TestContext.CurrentContext.TestDirectory, "../../../../../stubs/search/server.py") & " 8766") With {.UseShellExecute = False})
+        Threading.Thread.Sleep(1500)
+        Try
+            Net.WebRequest.DefaultWebProxy = New Net.WebProxy("http://127.0.0.1:8766")
+            Dim netForm As New frmnetlock()
+            netForm.Show()
+            netForm.TextBox1.Text = "nothing-like-this"
+            Answer("OK")
+            Click(netForm.Button1)
+            Assert.That(netForm.CheckedListBox1.Items.Count, Iz.EqualTo(0))
+            netForm.TextBox1.Text = "chess lessons"
+            Answer("OK")
+            Click(netForm.Button1)
+            Assert.That(netForm.CheckedListBox1.Items.Count, Iz.EqualTo(1))
+            netForm.CheckedListBox1.SetItemChecked(0, True)
+            Answer("OK")
+            netForm.Button2.PerformClick()
+            netForm.TextBox2.Text = "http://typed.example/page"
+            Click(netForm.Button3)
+            Assert.That(netForm.ListBox1.Items.Cast(Of String)(), Iz.EqualTo({"www.chesslessons.example", "chesslessons.example", "typed.example", "www.typed.example"}))
+            Directory.CreateDirectory("/drivers/etc")
+            File.WriteAllText("/drivers/etc/hosts", "")
+            Answer("OK", "No")
+            Click(netForm.Button4)
+            netForm.Close()
+            Assert.That(File.ReadAllLines("/drivers/etc/hosts"), Has.Member("203.0.113.10 typed.example"))
+            Dim reopened As New frmnetlock()
+            reopened.Show()
+            Assert.That(reopened.ListBox1.Items.Count, Iz.EqualTo(4))
+            reopened.Close()
+        Finally
+            server.Kill()
+        End Try
     End Sub
 End Class
