@@ -179,4 +179,23 @@ Public Class QuarevexTests
             server.Kill()
         End Try
     End Sub
+
+    <Test>
+    Public Sub SerialCommandReachesTheDeviceOnCom1()
+        Answer("OK", "OK")
+        Module1.Main()
+        Assert.That(answers.Count, Iz.EqualTo(0), "without the device both error messages show")
+
+        Dim received As String = Path.GetTempFileName()
+        Dim device As Process = Process.Start(New ProcessStartInfo("bash", Path.Combine(TestContext.CurrentContext.TestDirectory, "../../../../../stubs/serial/com1.sh") & " " & Environment.CurrentDirectory & " " & received) With {.UseShellExecute = False})
+        Threading.Thread.Sleep(1000)
+        Try
+            Module1.Main()
+            Threading.Thread.Sleep(500)
+            Assert.That(File.ReadAllText(received), Iz.EqualTo(vbLf & "AK5=1" & vbLf))
+        Finally
+            device.Kill()
+            File.Delete(received)
+        End Try
+    End Sub
 End Class
