@@ -23,6 +23,7 @@ Public Class QuarevexTests
 
     ''' <summary>Answers the next message boxes in turn, clicking the button of that caption.</summary>
     Private Sub Answer(ParamArray replies() As String)
+        answers.Clear()
         For Each reply As String In replies
             answers.Enqueue(reply)
         Next
