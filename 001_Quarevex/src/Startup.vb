@@ -10,7 +10,6 @@ Module Startup
         SplashScreen1.Timer1.Enabled = True
         Application.DoEvents()
         modranjo.Connec()
-        frmlockshort.MdiParent = Frmmain
         modranjo.baalersplash = 1
         Application.Run(Frmmain)
     End Sub
