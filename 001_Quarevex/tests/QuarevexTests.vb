@@ -20,10 +20,12 @@ Public Class QuarevexTests
 
     Private WithEvents answerer As New System.Windows.Forms.Timer With {.Interval = 100}
     Private answers As New Queue(Of String)
+    Private shown As New List(Of String)
 
-    ''' <summary>Answers the next message boxes in turn, clicking the button of that caption.</summary>
+    ''' <summary>Answers the next message boxes in turn, clicking the button of that caption, and notes their texts.</summary>
     Private Sub Answer(ParamArray replies() As String)
         answers.Clear()
+        shown.Clear()
         For Each reply As String In replies
             answers.Enqueue(reply)
         Next
@@ -34,6 +36,7 @@ Public Class QuarevexTests
         For Each box As System.Windows.Forms.Form In System.Windows.Forms.Application.OpenForms
             If box.GetType().Name <> "MessageBoxForm" OrElse answers.Count = 0 Then Continue For
             Dim reply As String = answers.Dequeue()
+            shown.Add(box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(box))
             For Each button As System.Windows.Forms.Control In box.Controls
                 If TypeOf button Is System.Windows.Forms.Button AndAlso button.Text.Replace("&", "") = reply Then
                     CType(button, System.Windows.Forms.Button).PerformClick()
@@ -63,6 +66,58 @@ Public Class QuarevexTests
     Public Sub RemoveDatabase()
         adcon.Close()
         File.Delete(dbFile)
+    End Sub
+
+    <Test>
+    Public Sub StartShowsTheMiniFormWhoseButtonsOpenEachToolInsideFrmmain()
+        Dim forms As Global.Quarevex.My.MyProject.MyForms = Global.Quarevex.My.MyProject.Forms
+        forms.SplashScreen1.Show()
+        forms.SplashScreen1.Timer1.Enabled = True
+        baalersplash = 1
+        forms.Frmmain.Show()
+        Dim waited As Stopwatch = Stopwatch.StartNew()
+        Do Until forms.frmlockshort.Visible OrElse waited.ElapsedMilliseconds > 10000
+            System.Windows.Forms.Application.DoEvents()
+        Loop
+        Assert.That(forms.frmlockshort.MdiParent, Iz.SameAs(forms.Frmmain))
+
+        Dim tools As New Dictionary(Of System.Windows.Forms.Button, Func(Of System.Windows.Forms.Form)) From {
+            {forms.frmlockshort.Button1, Function() forms.frmlock}, {forms.frmlockshort.Button2, Function() forms.frmnetlock},
+            {forms.frmlockshort.Button3, Function() forms.Form1}, {forms.frmlockshort.Button4, Function() forms.rmtadmin},
+            {forms.frmlockshort.Button5, Function() forms.test}}
+        For Each tool In tools
+            tool.Key.PerformClick()
+            forms.Form1.Timer1.Enabled = False
+            Assert.That(tool.Value.Invoke().Visible, Iz.True, tool.Key.Text)
+            Assert.That(tool.Value.Invoke().MdiParent, Iz.SameAs(forms.Frmmain), tool.Key.Text)
+        Next
+
+        forms.frmlockshort.Close()
+        forms.Frmmain.QuarevexToolStripMenuItem.PerformClick()
+        Assert.That(forms.frmlockshort.Visible, Iz.True)
+        Assert.That(forms.frmlockshort.MdiParent, Iz.SameAs(forms.Frmmain))
+        forms.Frmmain.Close()
+    End Sub
+
+    Private Shared Function ForceGuest() As Object
+        Return Microsoft.Win32.Registry.LocalMachine.OpenSubKey("SYSTEM\CurrentControlSet\Control\Lsa").GetValue("forceguest")
+    End Function
+
+    <Test>
+    Public Sub RemoteAdminOpensOnlyForThePasswordAndClosesOnClose()
+        Microsoft.Win32.Registry.LocalMachine.CreateSubKey("SYSTEM\CurrentControlSet\Control\Lsa").SetValue("forceguest", 5)
+        Dim admin As New rmtadmin()
+        admin.Show()
+        admin.TextBox1.Text = "guess"
+        Answer("OK")
+        admin.Button1.PerformClick()
+        Assert.That(shown, Iz.EqualTo({"Wrong password!"}))
+        Assert.That(ForceGuest(), Iz.EqualTo(5))
+        admin.TextBox1.Text = "ADMIN_PASSWORD_PLACEHOLDER"
+        admin.Button1.PerformClick()
+        Assert.That(ForceGuest(), Iz.EqualTo(0))
+        admin.Close()
+        Assert.That(ForceGuest(), Iz.EqualTo(1))
     End Sub
 
     <Test>

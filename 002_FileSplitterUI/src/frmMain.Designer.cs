@@ -476,7 +476,10 @@ namespace FileSplitterUI
 			{
 				this.fm.AbortMerge();
 			}
-			Application.Exit();
+			if (e.CloseReason != CloseReason.ApplicationExitCall)
+			{
+				Application.Exit();
+			}
 		}
 
 		private void btnGo_Click(object sender, EventArgs e)
