@@ -61,7 +61,7 @@ Public Class Form1
 
         For count = 0 To pE.Length - 1
 
-            If pE(count).ProcessName.ToString <> "bonnie" Or pE(count).ProcessName.ToString <> "ronnie" Then
+            If ProcessNameOf(pE(count)) <> "bonnie" Or ProcessNameOf(pE(count)) <> "ronnie" Then
 
                 Try
 
@@ -100,10 +100,10 @@ Public Class Form1
                     ListView1.Items(count).SubItems.Add(pE(count).PrivilegedProcessorTime.ToString)
 
                 Catch ex As Exception
-                    Dim s As String = pE(count).ProcessName.ToString
-                    If pE(count).ProcessName.ToString = "System" Then
+                    Dim s As String = ProcessNameOf(pE(count))
+                    If ProcessNameOf(pE(count)) = "System" Then
                         ListView1.Items(count).ForeColor = System.Drawing.Color.Green
-                    ElseIf pE(count).ProcessName.ToString = "Idle" Then
+                    ElseIf ProcessNameOf(pE(count)) = "Idle" Then
                         ListView1.Items(count).ForeColor = System.Drawing.Color.Green
                     Else
                         ListView1.Items(count).ForeColor = System.Drawing.Color.Red
@@ -141,6 +141,18 @@ Public Class Form1
         Timer1.Enabled = True
 
     End Sub
+
+    ''' <summary>
+    ''' The process name, or "" for a process that has ended since GetProcesses; Mono reads the
+    ''' name from the live process, so it throws where .NET keeps the name from the snapshot.
+    ''' </summary>
+    Private Function ProcessNameOf(ByVal p As Process) As String
+        Try
+            Return p.ProcessName
+        Catch ex As InvalidOperationException
+            Return ""
+        End Try
+    End Function
 
     Private Sub RefreshToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RefreshToolStripMenuItem.Click
 
@@ -183,7 +195,7 @@ Public Class Form1
 
         For count = 0 To pE.Length - 1
 
-            If pE(count).ProcessName.ToString <> "bonnie" Or pE(count).ProcessName.ToString <> "ronnie" Then
+            If ProcessNameOf(pE(count)) <> "bonnie" Or ProcessNameOf(pE(count)) <> "ronnie" Then
 
                 Try
 
@@ -216,10 +228,10 @@ Public Class Form1
                     ListView1.Items(count).SubItems.Add(pE(count).PrivilegedProcessorTime.ToString)
 
                 Catch ex As Exception
-                    Dim s As String = pE(count).ProcessName.ToString
-                    If pE(count).ProcessName.ToString = "System" Then
+                    Dim s As String = ProcessNameOf(pE(count))
+                    If ProcessNameOf(pE(count)) = "System" Then
                         ListView1.Items(count).ForeColor = System.Drawing.Color.Green
-                    ElseIf pE(count).ProcessName.ToString = "Idle" Then
+                    ElseIf ProcessNameOf(pE(count)) = "Idle" Then
                         ListView1.Items(count).ForeColor = System.Drawing.Color.Green
                     Else
                         ListView1.Items(count).ForeColor = System.Drawing.Color.Red
@@ -282,7 +294,7 @@ Public Class Form1
             refreshercodefunctioN()
         Else
             For count2 = 0 To pEN.Length - 1
-                If pEN(count2).ProcessName.ToString <> "System" Or pEN(count2).ProcessName.ToString <> "Idle" Then
+                If ProcessNameOf(pEN(count2)) <> "System" Or ProcessNameOf(pEN(count2)) <> "Idle" Then
 
                     Try
                         Dim memorytouse As Long
@@ -327,8 +339,10 @@ Public Class Form1
                 End If
 
                 System.Threading.Thread.Sleep(400)
-                ' ProgressBar defaults to a range of 0 to 100, matching a percentage.
-                pb1.Value = Decimal.Round(executerate, 1)
+                ' ProgressBar defaults to a range of 0 to 100, matching a percentage; a reading
+                ' outside it, such as the small negative values Mono's counter gives, is held at
+                ' the nearer end.
+                pb1.Value = Math.Max(pb1.Minimum, Math.Min(pb1.Maximum, Decimal.Round(executerate, 1)))
                 Application.DoEvents()
             Next
 
@@ -426,6 +440,9 @@ Public Class Form1
 
         Next
 
+        ' The previous picture and this Graphics are released, as a new pair is made every tick.
+        g.Dispose()
+        If picb.Image IsNot Nothing Then picb.Image.Dispose()
         picb.Image = img
 
     End Sub

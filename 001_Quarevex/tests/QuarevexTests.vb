@@ -170,6 +170,25 @@ Public Class QuarevexTests
     End Sub
 
     <Test>
+    Public Sub TaskBossRefreshListsANewProcessWhosePriorityItSetsAndThatItEnds()
+        Dim taskForm As New Form1()
+        taskForm.Show()
+        taskForm.Timer1.Enabled = False
+        Dim sleeper As Process = Process.Start(New ProcessStartInfo("sleep", "600") With {.UseShellExecute = False})
+        taskForm.RefreshToolStripMenuItem.PerformClick()
+        Dim row As System.Windows.Forms.ListViewItem = taskForm.ListView1.Items.Cast(Of System.Windows.Forms.ListViewItem)().Single(Function(r) r.SubItems.Count > 10 AndAlso r.SubItems(10).Text = sleeper.Id.ToString())
+        row.Selected = True
+        Answer("OK")
+        taskForm.BelowNormalToolStripMenuItem.PerformClick()
+        sleeper.Refresh()
+        Assert.That(sleeper.PriorityClass, Iz.EqualTo(ProcessPriorityClass.BelowNormal))
+        taskForm.EndProcessToolStripMenuItem.PerformClick()
+        Assert.That(sleeper.WaitForExit(5000), Iz.True)
+        Assert.That(shown, Iz.Empty)
+        taskForm.Close()
+    End Sub
+
+    <Test>
     Public Sub LockOnThisDiskSuperhidesAndMassUnlockClearsIt()
         Dim folder As String = Path.Combine(Path.GetTempPath(), "qlock-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(folder)
