@@ -456,8 +456,43 @@ Public Class Form1
     End Sub
 
     Private Sub LogoffStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LogoffStripMenuItem1.Click
+        Shell("shutdown.exe -l", AppWinStyle.MinimizedFocus)
+    End Sub
 
+    ''' <summary>
+    ''' The Shutdown items pass their delay in seconds to shutdown.exe: now, 5, 10 and 20 minutes.
+    ''' </summary>
+    Private Sub ShutdownNowToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ShutdownNowToolStripMenuItem.Click
+        Shell("shutdown.exe -s -t 0", AppWinStyle.MinimizedFocus)
+    End Sub
 
+    Private Sub After5MinsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles After5MinsToolStripMenuItem.Click
+        Shell("shutdown.exe -s -t 300", AppWinStyle.MinimizedFocus)
+    End Sub
+
+    Private Sub MinsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MinsToolStripMenuItem.Click
+        Shell("shutdown.exe -s -t 600", AppWinStyle.MinimizedFocus)
+    End Sub
+
+    Private Sub ToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem2.Click
+        Shell("shutdown.exe -s -t 1200", AppWinStyle.MinimizedFocus)
+    End Sub
+
+    ''' <summary>
+    ''' Starts the program the user types; an empty answer does nothing.
+    ''' </summary>
+    Private Sub NewTaskToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NewTaskToolStripMenuItem.Click
+        Dim program As String = Trim(InputBox("Type the name of a program to start:", "New Task"))
+        If program = "" Then Exit Sub
+        Try
+            Shell(program, AppWinStyle.NormalFocus)
+        Catch ex As Exception
+            MessageBox.Show(ex.ToString)
+        End Try
+    End Sub
+
+    Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
+        Me.Close()
     End Sub
 
     Private Sub EndProcessToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EndProcessToolStripMenuItem.Click

@@ -188,6 +188,32 @@ Public Class QuarevexTests
         taskForm.Close()
     End Sub
 
+    ''' <summary>Waits up to 5 seconds for the shutdown.exe stand-in to have logged that many requests.</summary>
+    Private Shared Function ShutdownRequests(ByVal count As Integer) As String()
+        Dim waited As Stopwatch = Stopwatch.StartNew()
+        Do Until (File.Exists("shutdown.log") AndAlso File.ReadAllLines("shutdown.log").Length >= count) OrElse waited.ElapsedMilliseconds > 5000
+            Threading.Thread.Sleep(50)
+        Loop
+        Return File.ReadAllLines("shutdown.log")
+    End Function
+
+    <Test>
+    Public Sub TaskBossLogOffAndShutdownGoToTheShutdownCommand()
+        File.Delete("shutdown.log")
+        Dim taskForm As New Form1()
+        taskForm.Show()
+        taskForm.Timer1.Enabled = False
+        Try
+            taskForm.LogoffStripMenuItem1.PerformClick()
+            Assert.That(ShutdownRequests(1), Iz.EqualTo({"-l"}))
+            taskForm.After5MinsToolStripMenuItem.PerformClick()
+            Assert.That(ShutdownRequests(2), Iz.EqualTo({"-l", "-s -t 300"}))
+        Finally
+            taskForm.Close()
+            File.Delete("shutdown.log")
+        End Try
+    End Sub
+
     <Test>
     Public Sub LockOnThisDiskSuperhidesAndMassUnlockClearsIt()
         Dim folder As String = Path.Combine(Path.GetTempPath(), "qlock-" & Guid.NewGuid().ToString("N"))
