@@ -6,17 +6,22 @@ Imports System.Security.AccessControl
 ''' </summary>
 Public Class DirectoryExample
 
+    ''' <summary>
+    ''' A folder rule covers the folder, its subfolders and its files.
+    ''' </summary>
+    Private Const FolderInheritance As InheritanceFlags = InheritanceFlags.ContainerInherit Or InheritanceFlags.ObjectInherit
+
     Public Shared Sub AddDirectorySecurity(ByVal FileName As String, ByVal Account As String, ByVal Rights As FileSystemRights, ByVal ControlType As AccessControlType)
         Dim dInfo As New DirectoryInfo(FileName)
         Dim dSecurity As DirectorySecurity = dInfo.GetAccessControl()
-        dSecurity.AddAccessRule(New FileSystemAccessRule(Account, Rights, ControlType))
+        dSecurity.AddAccessRule(New FileSystemAccessRule(Account, Rights, FolderInheritance, PropagationFlags.None, ControlType))
         dInfo.SetAccessControl(dSecurity)
     End Sub
 
     Public Shared Sub RemoveDirectorySecurity(ByVal FileName As String, ByVal Account As String, ByVal Rights As FileSystemRights, ByVal ControlType As AccessControlType)
         Dim dInfo As New DirectoryInfo(FileName)
         Dim dSecurity As DirectorySecurity = dInfo.GetAccessControl()
-        dSecurity.RemoveAccessRule(New FileSystemAccessRule(Account, Rights, ControlType))
+        dSecurity.RemoveAccessRule(New FileSystemAccessRule(Account, Rights, FolderInheritance, PropagationFlags.None, ControlType))
         dInfo.SetAccessControl(dSecurity)
     End Sub
 

@@ -19,9 +19,9 @@ Public Class frmlock
                               ByVal nFileSystemNameSize As Integer) As Integer
 
     ''' <summary>
-    ''' Holds the stored locations for Button1's duplicate check. It is only cleared at the end of
-    ''' Button1, so an early exit leaves entries that the next click appends again. Repeated entries
-    ''' do not change the equality test.
+    ''' Holds the stored locations for Button1's duplicate check. It is only cleared at the ends of
+    ''' Button1's two branches, so an early exit leaves entries that the next click appends again.
+    ''' Repeated entries do not change the equality test.
     ''' </summary>
     Dim arr As New ArrayList
 
@@ -417,7 +417,7 @@ Public Class frmlock
                 sql = "select * from TBLMDATA"
                 rloc.Open(sql, adcon, 1, 3)
                 rloc.AddNew()
-                rloc.Fields("filetype").Value = "Folder"
+                rloc.Fields("filetype").Value = FILE2BLCKTYPE
                 rloc.Fields("name").Value = finalname(finalname.Length - 1)
                 rloc.Fields("location").Value = Trim(TextBox1.Text)
                 rloc.Fields("time").Value = Now()
@@ -437,6 +437,9 @@ Public Class frmlock
                 ToolStripStatusLabel1.Text = "Status: Done"
             End If
 
+            ' The lock below needs NTFS, so the branch ends here, superhidden or not.
+            arr.Clear()
+            Exit Sub
         End If
 
         ''''''''Make a File location DataBase SEt!!
@@ -996,8 +999,9 @@ Public Class frmlock
     ''' Cells(1) holds the FullName of the found file. Only files are listed, so the type is always
     ''' File.
     ''' </summary>
-    Private Sub DataGridView2_CellContentDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView2.CellContentDoubleClick
-        If Me.DataGridView2.Rows.Count <= 0 Then
+    Private Sub DataGridView2_CellContentDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView2.CellContentDoubleClick, DataGridView2.CellDoubleClick
+        ' Mono raises CellDoubleClick but never CellContentDoubleClick; a header's row index is -1.
+        If Me.DataGridView2.Rows.Count <= 0 OrElse e.RowIndex < 0 Then
             Exit Sub
         End If
 

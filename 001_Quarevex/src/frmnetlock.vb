@@ -71,8 +71,11 @@ Public Class frmnetlock
     Public Function GetUrl(ByVal url As String) As String
         Try
             Dim request As WebRequest = WebRequest.Create(url)
-            Dim reader As New StreamReader(request.GetResponse().GetResponseStream())
+            Dim response As WebResponse = request.GetResponse()
+            Dim reader As New StreamReader(response.GetResponseStream())
             GetUrl = reader.ReadToEnd()
+            ' Closing frees the connection; only two to one host may be open at once.
+            response.Close()
         Catch ex As Exception
             GetUrl = ""
         End Try

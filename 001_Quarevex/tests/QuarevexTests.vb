@@ -215,27 +215,62 @@ Public Class QuarevexTests
     End Sub
 
     <Test>
-    Public Sub LockOnThisDiskSuperhidesAndMassUnlockClearsIt()
+    Public Sub LockOnThisDiskSuperhidesAFileAndAFolderAndMassUnlockClearsThem()
         Dim folder As String = Path.Combine(Path.GetTempPath(), "qlock-" & Guid.NewGuid().ToString("N"))
+        Dim file As String = folder & ".txt"
         Directory.CreateDirectory(folder)
+        System.IO.File.WriteAllText(file, "")
         Dim lockForm As New frmlock()
         lockForm.Show()
-        FILE2BLCKTYPE = "Folder"
-        lockForm.TextBox1.Text = folder
-        Answer("OK", "Yes", "OK", "OK")
-        Click(lockForm.Button1)
-        Assert.That(Run("attrib " & folder), Iz.EqualTo("H S     " & folder))
-        Assert.That(lockForm.DataGridView1.RowCount, Iz.EqualTo(1))
-        Assert.That(lockForm.DataGridView1.Rows(0).Cells(8).Value, Iz.EqualTo("Hidden"))
-        Assert.That(lockForm.txtlog.Text, Does.StartWith("Superhidden : " & folder))
+        For Each target In {Tuple.Create(folder, "Folder"), Tuple.Create(file, "File")}
+            FILE2BLCKTYPE = target.Item2
+            lockForm.TextBox1.Text = target.Item1
+            Answer("OK", "Yes", "OK", "OK")
+            Click(lockForm.Button1)
+            Assert.That(shown, Iz.EqualTo({"Not a Valid NTFS Drive. Cannot Lock.!", "Do you want to superhide the folder ?", "The folder is successfully superhidden"}))
+            Assert.That(Run("attrib " & target.Item1), Iz.EqualTo("H S     " & target.Item1))
+            Assert.That(lockForm.txtlog.Text, Does.StartWith("Superhidden : " & target.Item1))
+        Next
+        Assert.That(lockForm.DataGridView1.Rows.Cast(Of System.Windows.Forms.DataGridViewRow)().Select(Function(r) r.Cells(1).Value & " " & r.Cells(8).Value), Iz.EqualTo({"Folder Hidden", "File Hidden"}))
 
         lockForm.DataGridView1.Rows(0).Cells(0).Value = 1
+        lockForm.DataGridView1.Rows(1).Cells(0).Value = 1
         Answer("OK")
         Click(lockForm.Button4)
         Assert.That(Run("attrib " & folder), Iz.EqualTo("        " & folder))
+        Assert.That(Run("attrib " & file), Iz.EqualTo("        " & file))
         Assert.That(Rows("TBLMDATA"), Iz.EqualTo(0))
         lockForm.Close()
         Directory.Delete(folder)
+        System.IO.File.Delete(file)
+    End Sub
+
+    <Test>
+    Public Sub SearchLockFindsFilesBelowAFolderAndADoubleClickTakesOneToTheLockTab()
+        Dim folder As String = Path.Combine(Path.GetTempPath(), "qsearch-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(Path.Combine(folder, "a", "b"))
+        Dim song As String = Path.Combine(folder, "a", "b", "song.mp3")
+        File.WriteAllText(song, "")
+        File.WriteAllText(Path.Combine(folder, "a", "notes.txt"), "")
+        Dim search As New frmlock.FileSearch()
+        search.Search(New DirectoryInfo(folder), "*.mp3", "*")
+        Assert.That(search.Files.Cast(Of FileInfo)().Select(Function(f) f.FullName), Iz.EqualTo({song}))
+        Assert.That(search.Directories.Count, Iz.EqualTo(2))
+
+        Dim lockForm As New frmlock()
+        lockForm.Show()
+        lockForm.TabControl1.SelectedTab = lockForm.DataGridView2.Parent
+        lockForm.DataGridView2.RowCount = 1
+        lockForm.DataGridView2.Rows(0).Cells(0).Value = "song.mp3"
+        lockForm.DataGridView2.Rows(0).Cells(1).Value = song
+        FILE2BLCKTYPE = "Folder"
+        ' Raises CellDoubleClick as a double-click on the row does; Mono raises no CellContentDoubleClick.
+        GetType(System.Windows.Forms.DataGridView).GetMethod("OnCellDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(lockForm.DataGridView2, {New System.Windows.Forms.DataGridViewCellEventArgs(0, 0)})
+        Assert.That(lockForm.TextBox1.Text, Iz.EqualTo(song))
+        Assert.That(FILE2BLCKTYPE, Iz.EqualTo("File"))
+        Assert.That(lockForm.TabControl1.SelectedTab, Iz.SameAs(lockForm.TabPage1))
+        lockForm.Close()
+        Directory.Delete(folder, True)
     End Sub
 
     Private Shared Function Run(ByVal command As String) As String
@@ -266,6 +301,12 @@ Public Class QuarevexTests
             netForm.TextBox2.Text = "http://typed.example/page"
             Click(netForm.Button3)
             Assert.That(netForm.ListBox1.Items.Cast(Of String)(), Iz.EqualTo({"www.chesslessons.example", "chesslessons.example", "typed.example", "www.typed.example"}))
+            For Each query As String In {"recipes", "weather", "football"}
+                netForm.TextBox1.Text = query
+                Answer("OK")
+                Click(netForm.Button1)
+                Assert.That(netForm.CheckedListBox1.Items.Count, Iz.EqualTo(1), query)
+            Next
             Directory.CreateDirectory("/drivers/etc")
             File.WriteAllText("/drivers/etc/hosts", "")
             Answer("OK", "No")
