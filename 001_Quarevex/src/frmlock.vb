@@ -19,9 +19,8 @@ Public Class frmlock
                               ByVal nFileSystemNameSize As Integer) As Integer
 
     ''' <summary>
-    ''' Holds the stored locations for Button1's duplicate check. It is only cleared at the ends of
-    ''' Button1's two branches, so an early exit leaves entries that the next click appends again.
-    ''' Repeated entries do not change the equality test.
+    ''' Holds the stored locations for Button1's duplicate check. Each click empties it and reads
+    ''' TBLMDATA again, so it holds the records as they are at that click.
     ''' </summary>
     Dim arr As New ArrayList
 
@@ -325,6 +324,7 @@ Public Class frmlock
         Dim sqlbf As String
         sqlbf = "select * from TBLMDATA"
         rsearchbf.Open(sqlbf, adcon, 1, 3)
+        arr.Clear()
         If Not (rsearchbf.EOF) Then
             Do Until rsearchbf.EOF
                 arr.Add(rsearchbf.Fields("location").Value)
@@ -591,7 +591,7 @@ Public Class frmlock
 
                 Else
                     ' Leaving here skips rsdf.Update, so no TBLMDATA record is written for this
-                    ' attempt. arr is not cleared on this path.
+                    ' attempt.
                     MsgBox("Check The User Against Which you wanna Lock...", MsgBoxStyle.Information)
                     ToolStripStatusLabel1.Text = "Status: Done"
 

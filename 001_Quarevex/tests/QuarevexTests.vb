@@ -232,6 +232,10 @@ Public Class QuarevexTests
             Assert.That(lockForm.txtlog.Text, Does.StartWith("Superhidden : " & target.Item1))
         Next
         Assert.That(lockForm.DataGridView1.Rows.Cast(Of System.Windows.Forms.DataGridViewRow)().Select(Function(r) r.Cells(1).Value & " " & r.Cells(8).Value), Iz.EqualTo({"Folder Hidden", "File Hidden"}))
+        lockForm.TextBox1.Text = folder
+        Answer("OK")
+        Click(lockForm.Button1)
+        Assert.That(shown, Iz.EqualTo({"          This folder is already locked!!!!" & vbCrLf & "Please UNLOCK the folder at first and then lock it."}))
 
         lockForm.DataGridView1.Rows(0).Cells(0).Value = 1
         lockForm.DataGridView1.Rows(1).Cells(0).Value = 1
@@ -240,6 +244,17 @@ Public Class QuarevexTests
         Assert.That(Run("attrib " & folder), Iz.EqualTo("        " & folder))
         Assert.That(Run("attrib " & file), Iz.EqualTo("        " & file))
         Assert.That(Rows("TBLMDATA"), Iz.EqualTo(0))
+
+        FILE2BLCKTYPE = "Folder"
+        lockForm.TextBox1.Text = folder
+        Answer("OK", "Yes", "OK", "OK")
+        Click(lockForm.Button1)
+        Assert.That(shown, Iz.EqualTo({"Not a Valid NTFS Drive. Cannot Lock.!", "Do you want to superhide the folder ?", "The folder is successfully superhidden"}))
+        Assert.That(Run("attrib " & folder), Iz.EqualTo("H S     " & folder))
+        Assert.That(Rows("TBLMDATA"), Iz.EqualTo(1))
+        lockForm.DataGridView1.Rows(0).Cells(0).Value = 1
+        Answer("OK")
+        Click(lockForm.Button4)
         lockForm.Close()
         Directory.Delete(folder)
         System.IO.File.Delete(file)
