@@ -324,7 +324,8 @@ Public Class Form1
             ' Instance "0" is the first processor, not the total.
             pc.InstanceName = "0"
             ' 101 samples at 400 ms keep this tick busy for about 40 seconds. DoEvents keeps the
-            ' window responsive and also lets further Timer1 ticks run inside this loop.
+            ' window responsive and also lets further Timer1 ticks run inside this loop; once this
+            ' form has been closed within it, the loop stops.
             For i As Integer = 0 To 100
 
                 executerate = pc.NextValue()
@@ -332,6 +333,7 @@ Public Class Form1
                 ' drawgraph takes an Integer, so the rounded value is converted again, to a whole
                 ' percent.
                 drawgraph(Decimal.Round(executerate, 1))
+                If IsDisposed Then Exit For
                 ' The first NextValue of a rate counter returns 0, so a zero does not overwrite
                 ' the label.
                 If executerate <> 0 Then
@@ -344,7 +346,11 @@ Public Class Form1
                 ' the nearer end.
                 pb1.Value = Math.Max(pb1.Minimum, Math.Min(pb1.Maximum, Decimal.Round(executerate, 1)))
                 Application.DoEvents()
+                If IsDisposed Then Exit For
             Next
+            ' Mono's DoEvents drops the quit message of a main form closed within this loop, so
+            ' the program ends here once every form has closed, as it does on .NET.
+            If IsDisposed AndAlso Application.OpenForms.Count = 0 Then End
 
         End If
 

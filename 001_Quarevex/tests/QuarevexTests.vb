@@ -188,6 +188,27 @@ Public Class QuarevexTests
         taskForm.Close()
     End Sub
 
+    <Test>
+    Public Sub TaskBossClosedDuringItsTickStopsTheTickWhileFrmmainGoesOn()
+        Dim mainForm As New Frmmain()
+        mainForm.Show()
+        Dim taskForm As New Form1() With {.MdiParent = mainForm}
+        taskForm.Show()
+        taskForm.Timer1.Enabled = False
+        GetType(Form1).GetField("no_of_prooos", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(taskForm, Integer.MaxValue)
+        Dim closer As New System.Windows.Forms.Timer With {.Interval = 1000}
+        AddHandler closer.Tick, Sub()
+                                    closer.Stop()
+                                    taskForm.Close()
+                                End Sub
+        closer.Start()
+        Dim took As Stopwatch = Stopwatch.StartNew()
+        GetType(Form1).GetMethod("Timer1_Tick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(taskForm, {taskForm.Timer1, EventArgs.Empty})
+        Assert.That(took.ElapsedMilliseconds, Iz.LessThan(5000))
+        Assert.That(taskForm.IsDisposed And Not mainForm.IsDisposed, Iz.True)
+        mainForm.Close()
+    End Sub
+
     ''' <summary>Waits up to 5 seconds for the shutdown.exe stand-in to have logged that many requests.</summary>
     Private Shared Function ShutdownRequests(ByVal count As Integer) As String()
         Dim waited As Stopwatch = Stopwatch.StartNew()
