@@ -438,7 +438,6 @@ Public Class frmlock
             End If
 
             ' The lock below needs NTFS, so the branch ends here, superhidden or not.
-            arr.Clear()
             Exit Sub
         End If
 
