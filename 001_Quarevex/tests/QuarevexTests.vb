@@ -235,6 +235,17 @@ Public Class QuarevexTests
         End Try
     End Sub
 
+    ''' <summary>Locks the target on this (non-NTFS) disk, answering Yes to superhide it, and checks its messages, marks and log line.</summary>
+    Private Sub Superhide(ByVal lockForm As frmlock, ByVal target As String, ByVal type As String)
+        FILE2BLCKTYPE = type
+        lockForm.TextBox1.Text = target
+        Answer("OK", "Yes", "OK", "OK")
+        Click(lockForm.Button1)
+        Assert.That(shown, Iz.EqualTo({"Not a Valid NTFS Drive. Cannot Lock.!", "Do you want to superhide the folder ?", "The folder is successfully superhidden"}))
+        Assert.That(Run("attrib " & target), Iz.EqualTo("H S     " & target))
+        Assert.That(lockForm.txtlog.Text, Does.StartWith("Superhidden : " & target))
+    End Sub
+
     <Test>
     Public Sub LockOnThisDiskSuperhidesAFileAndAFolderAndMassUnlockClearsThem()
         Dim folder As String = Path.Combine(Path.GetTempPath(), "qlock-" & Guid.NewGuid().ToString("N"))
@@ -243,15 +254,8 @@ Public Class QuarevexTests
         System.IO.File.WriteAllText(file, "")
         Dim lockForm As New frmlock()
         lockForm.Show()
-        For Each target In {Tuple.Create(folder, "Folder"), Tuple.Create(file, "File")}
-            FILE2BLCKTYPE = target.Item2
-            lockForm.TextBox1.Text = target.Item1
-            Answer("OK", "Yes", "OK", "OK")
-            Click(lockForm.Button1)
-            Assert.That(shown, Iz.EqualTo({"Not a Valid NTFS Drive. Cannot Lock.!", "Do you want to superhide the folder ?", "The folder is successfully superhidden"}))
-            Assert.That(Run("attrib " & target.Item1), Iz.EqualTo("H S     " & target.Item1))
-            Assert.That(lockForm.txtlog.Text, Does.StartWith("Superhidden : " & target.Item1))
-        Next
+        Superhide(lockForm, folder, "Folder")
+        Superhide(lockForm, file, "File")
         Assert.That(lockForm.DataGridView1.Rows.Cast(Of System.Windows.Forms.DataGridViewRow)().Select(Function(r) r.Cells(1).Value & " " & r.Cells(8).Value), Iz.EqualTo({"Folder Hidden", "File Hidden"}))
         lockForm.TextBox1.Text = folder
         Answer("OK")
@@ -266,12 +270,7 @@ Public Class QuarevexTests
         Assert.That(Run("attrib " & file), Iz.EqualTo("        " & file))
         Assert.That(Rows("TBLMDATA"), Iz.EqualTo(0))
 
-        FILE2BLCKTYPE = "Folder"
-        lockForm.TextBox1.Text = folder
-        Answer("OK", "Yes", "OK", "OK")
-        Click(lockForm.Button1)
-        Assert.That(shown, Iz.EqualTo({"Not a Valid NTFS Drive. Cannot Lock.!", "Do you want to superhide the folder ?", "The folder is successfully superhidden"}))
-        Assert.That(Run("attrib " & folder), Iz.EqualTo("H S     " & folder))
+        Superhide(lockForm, folder, "Folder")
         Assert.That(Rows("TBLMDATA"), Iz.EqualTo(1))
         lockForm.DataGridView1.Rows(0).Cells(0).Value = 1
         Answer("OK")
