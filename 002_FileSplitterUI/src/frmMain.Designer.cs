@@ -380,7 +380,7 @@ namespace FileSplitterUI
 			this.lblFileName.Text = "Source File";
 			this.lblFileName.TextAlign = ContentAlignment.MiddleRight;
 			this.dlgOpen.Filter = "Tous les fichiers|*.*";
-			this.dlgOpen.InitialDirectory = "%Documents%";
+			this.dlgOpen.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments);
 			this.dlgOpen.Title = "Selectionner le fichier à fractionner";
 			this.dlgSaveTo.Description = "Selectionner le Dossier de destination";
 			this.webBrowser1.Location = new System.Drawing.Point(423, 239);
@@ -500,7 +500,7 @@ namespace FileSplitterUI
 				this.setCacheSize(sender, e);
 				this.setMaxSize(sender, e);
 				this.setVisible(this.prgbProgress, true);
-				this.fs = new Splitter(this.dlgOpen.FileName, this.dlgSaveTo.SelectedPath, this.CacheSize, this.SizeLimit);
+				this.fs = new Splitter(this.txtFileName.Text, this.txtFolderPath.Text, this.CacheSize, this.SizeLimit);
 				this.fs.SplitDone += this.fs_SplitDone;
 				this.fs.partialSplitDone += this.fs_partialSplitDone;
 				this.fs.SplitError += this.fs_SplitError;
@@ -513,10 +513,11 @@ namespace FileSplitterUI
 				{
 					return;
 				}
+				this.DisableControls(true);
 				this.setProgressBarValue(this.prgbProgress, 0);
 				this.CacheSize = 7340032u;
 				this.setVisible(this.prgbProgress, true);
-				this.fm = new Merger(this.dlgSaveTo.SelectedPath, this.CacheSize);
+				this.fm = new Merger(this.txtFolderPath.Text, this.CacheSize);
 				this.fm.MergeDone += this.fm_MergeDone;
 				this.fm.partialMergeDone += this.fm_partialMergeDone;
 				this.fm.MergeError += this.fm_MergeError;

@@ -1,4 +1,6 @@
+using System;
 using System.Collections.Generic;
+using System.IO;
 using System.Reflection;
 using System.Windows.Forms;
 using Microsoft.Win32;
@@ -6,7 +8,7 @@ using NUnit.Framework;
 
 namespace FileSplitterUI.Tests
 {
-	/// <summary>frmMain's trial count, on this test's own values in Mono's registry; the user's are put back after.</summary>
+	/// <summary>frmMain, from its trial count on, on this test's own values in Mono's registry; the user's are put back after.</summary>
 	[TestFixture, Apartment(System.Threading.ApartmentState.STA), NonParallelizable]
 	public class TrialTests
 	{
@@ -58,6 +60,21 @@ namespace FileSplitterUI.Tests
 			}
 		}
 
+		private static T Field<T>(frmMain form, string name)
+		{
+			return (T)typeof(frmMain).GetField(name, BindingFlags.NonPublic | BindingFlags.Instance).GetValue(form);
+		}
+
+		/// <summary>Clicks Go, then lets the form run until the worker's message box has been answered.</summary>
+		private void Go(frmMain form)
+		{
+			int answered = shown.Count;
+			Field<Button>(form, "btnGo").PerformClick();
+			Assert.That(Field<Button>(form, "btnGo").Enabled, Is.False, "Go is enabled while the worker runs");
+			for (DateTime end = DateTime.Now.AddSeconds(20); shown.Count == answered && DateTime.Now < end; )
+				Application.DoEvents();
+		}
+
 		private static void Uses(string count)
 		{
 			RegistryKey key = Registry.CurrentUser.CreateSubKey(KeyName);
@@ -89,6 +106,33 @@ namespace FileSplitterUI.Tests
 			Assert.That(form.Visible, Is.False);
 			// Takes the quit message that Application.Exit posts, so later message boxes of this process stay up.
 			Application.DoEvents();
+		}
+
+		[Test]
+		public void GoSplitsTheTypedFileIntoTheTypedFolderThenMergesItBack()
+		{
+			Uses("5");
+			string folder = Path.Combine(Path.GetTempPath(), "fsui-" + Guid.NewGuid().ToString("N"));
+			Directory.CreateDirectory(folder);
+			byte[] data = new byte[1500000];
+			new Random(3).NextBytes(data);
+			File.WriteAllBytes(folder + ".bin", data);
+			frmMain form = new frmMain();
+			form.Show();
+			Field<TextBox>(form, "txtFileName").Text = folder + ".bin";
+			Field<TextBox>(form, "txtFolderPath").Text = folder;
+			Go(form);
+			File.Delete(folder + ".bin");
+			Assert.That(shown[1], Does.StartWith("Done Splitting 1500000 bytes"));
+			Assert.That(Directory.GetFiles(folder), Has.Length.EqualTo(2));
+
+			Field<RadioButton>(form, "rdbMerge").Checked = true;
+			Field<TextBox>(form, "txtFolderPath").Text = folder;
+			Go(form);
+			Assert.That(shown[2], Does.StartWith("Done Merging 1500000 bytes"));
+			Assert.That(File.ReadAllBytes(folder + Path.DirectorySeparatorChar + Path.GetFileName(folder) + ".bin"), Is.EqualTo(data));
+			form.Dispose();
+			Directory.Delete(folder, true);
 		}
 	}
 }
