@@ -19,6 +19,12 @@ Public Class Form1
     Dim no_of_prooos As Integer
 
     ''' <summary>
+    ''' True while a tick samples the processor, so a tick run inside its DoEvents leaves the
+    ''' sampling to it.
+    ''' </summary>
+    Dim sampling As Boolean
+
+    ''' <summary>
     ''' "." names the local machine for GetProcessById.
     ''' </summary>
     Public mcname As String = "."
@@ -288,8 +294,8 @@ Public Class Form1
 
         Dim pEN As Process() = Process.GetProcesses()
 
-        ' A rise in the process count triggers a full rebuild. Otherwise rows are matched to
-        ' processes by position only, and just memory and percentage are rewritten.
+        ' A rise in the process count triggers a full rebuild. Otherwise each process's row is
+        ' found by its Id, and just memory and percentage are rewritten.
         If no_of_prooos < pEN.Length Then
             refreshercodefunctioN()
         Else
@@ -297,6 +303,7 @@ Public Class Form1
                 If ProcessNameOf(pEN(count2)) <> "System" Or ProcessNameOf(pEN(count2)) <> "Idle" Then
 
                     Try
+                        Dim row As ListViewItem = ListView1.Items.Cast(Of ListViewItem)().First(Function(r) r.SubItems.Count > 10 AndAlso r.SubItems(10).Text = pEN(count2).Id.ToString())
                         Dim memorytouse As Long
                         memorytouse = pEN(count2).WorkingSet64 / 1024
 
@@ -304,9 +311,9 @@ Public Class Form1
 
                         ' Rows at or below 4000 K keep their previous values.
                         If memorytouse > 4000 Then
-                            ListView1.Items(count2).SubItems.Item(2).Text = memorytouse & "K"
+                            row.SubItems.Item(2).Text = memorytouse & "K"
 
-                            ListView1.Items(count2).SubItems.Item(4).Text = Decimal.Round(downturnrate, 2) & "%"
+                            row.SubItems.Item(4).Text = Decimal.Round(downturnrate, 2) & "%"
                             ListView1.Update()
                         End If
 
@@ -317,6 +324,8 @@ Public Class Form1
             Next
 
 
+            If sampling Then Exit Sub
+            sampling = True
             Dim pc As New System.Diagnostics.PerformanceCounter
 
             pc.CategoryName = "Processor"
@@ -324,8 +333,9 @@ Public Class Form1
             ' Instance "0" is the first processor, not the total.
             pc.InstanceName = "0"
             ' 101 samples at 400 ms keep this tick busy for about 40 seconds. DoEvents keeps the
-            ' window responsive and also lets further Timer1 ticks run inside this loop; once this
-            ' form has been closed within it, the loop stops.
+            ' window responsive; further Timer1 ticks run inside this loop rewrite the memory
+            ' columns and leave the sampling to it. Once this form has been closed within it, the
+            ' loop stops.
             For i As Integer = 0 To 100
 
                 executerate = pc.NextValue()
@@ -348,6 +358,8 @@ Public Class Form1
                 Application.DoEvents()
                 If IsDisposed Then Exit For
             Next
+            pc.Dispose()
+            sampling = False
             ' Mono's DoEvents drops the quit message of a main form closed within this loop, so
             ' the program ends here once every form has closed, as it does on .NET.
             If IsDisposed AndAlso Application.OpenForms.Count = 0 Then End
@@ -375,31 +387,35 @@ Public Class Form1
 
                 ' 6 is MsgBoxResult.Yes.
                 If se = 6 Then
-                    Dim procID = Process.GetProcessById(Integer.Parse(lits.SubItems(10).Text))
+                    Try
+                        Dim procID = Process.GetProcessById(Integer.Parse(lits.SubItems(10).Text))
 
-                    Dim processName As String
-                    processName = procID.ProcessName
+                        Dim processName As String
+                        processName = procID.ProcessName
 
-                    procID.Kill()
+                        procID.Kill()
 
-                    ' Blocks until the process has exited before reporting it ended.
-                    procID.WaitForExit()
+                        ' Blocks until the process has exited before reporting it ended.
+                        procID.WaitForExit()
 
-                    MsgBox(processName & " Ended!")
-                    ' Keeps the count equal to the live process count, so the next tick does not
-                    ' see a rise and rebuild.
-                    no_of_prooos = no_of_prooos - 1
-                    Label1.Text = "Processes:" & no_of_prooos
+                        MsgBox(processName & " Ended!")
+                        ' Keeps the count equal to the live process count, so the next tick does not
+                        ' see a rise and rebuild.
+                        no_of_prooos = no_of_prooos - 1
+                        Label1.Text = "Processes:" & no_of_prooos
+
+                        ' With FullRowSelect, double-clicking selects the clicked row, so this removes
+                        ' the ended process from the list.
+                        If ListView1.SelectedIndices.Count > 0 Then
+                            Dim selectedIndex As Object = ListView1.SelectedIndices(0)
+                            ListView1.Items.RemoveAt(selectedIndex)
+                        End If
+                    Catch ex As Exception
+                        MessageBox.Show(ex.ToString)
+                    End Try
                 End If
             End If
             Timer1.Enabled = True
-        End If
-
-        ' With FullRowSelect, double-clicking selects the clicked row, so this removes it from the
-        ' list.
-        If ListView1.SelectedIndices.Count > 0 Then
-            Dim selectedIndex As Object = ListView1.SelectedIndices(0)
-            ListView1.Items.RemoveAt(selectedIndex)
         End If
     End Sub
 

@@ -169,6 +169,16 @@ Public Class QuarevexTests
         taskForm.Close()
     End Sub
 
+    ''' <summary>Double-clicks the row as the mouse does: the pointer on it, then the list's double-click.</summary>
+    Private Shared Sub DoubleClick(ByVal list As System.Windows.Forms.ListView, ByVal row As System.Windows.Forms.ListViewItem)
+        row.EnsureVisible()
+        Dim spot As New Drawing.Point(row.Bounds.Left + 5, row.Bounds.Top + row.Bounds.Height \ 2)
+        System.Windows.Forms.Cursor.Position = list.PointToScreen(spot)
+        GetType(System.Windows.Forms.Control).GetMethod("OnMouseDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(list, {New System.Windows.Forms.MouseEventArgs(System.Windows.Forms.MouseButtons.Left, 2, spot.X, spot.Y, 0)})
+        Assert.That(CType(list.FindForm(), Form1).Timer1.Enabled, Iz.True)
+        CType(list.FindForm(), Form1).Timer1.Enabled = False
+    End Sub
+
     <Test>
     Public Sub TaskBossRefreshListsANewProcessWhosePriorityItSetsAndThatItEnds()
         Dim taskForm As New Form1()
@@ -182,28 +192,53 @@ Public Class QuarevexTests
         taskForm.BelowNormalToolStripMenuItem.PerformClick()
         sleeper.Refresh()
         Assert.That(sleeper.PriorityClass, Iz.EqualTo(ProcessPriorityClass.BelowNormal))
+        Answer("No")
+        DoubleClick(taskForm.ListView1, row)
+        Assert.That(shown.Single(), Does.StartWith("End Task sleep"))
+        Assert.That(taskForm.ListView1.Items.Contains(row) And Not sleeper.HasExited, Iz.True)
+        Answer("OK")
         taskForm.EndProcessToolStripMenuItem.PerformClick()
         Assert.That(sleeper.WaitForExit(5000), Iz.True)
         Assert.That(shown, Iz.Empty)
+        ' The row of the ended process is still listed; ending it again shows the error.
+        Answer("Yes", "OK")
+        DoubleClick(taskForm.ListView1, row)
+        Assert.That(shown(1), Does.Contain(sleeper.Id.ToString()))
+        Assert.That(taskForm.ListView1.Items.Contains(row), Iz.True)
         taskForm.Close()
     End Sub
 
     <Test>
-    Public Sub TaskBossClosedDuringItsTickStopsTheTickWhileFrmmainGoesOn()
+    Public Sub TaskBossTickWritesEachRowByIdRunsOneSamplingAtATimeAndStopsWhenClosed()
+        Dim ended As Process = Process.Start(New ProcessStartInfo("sleep", "600") With {.UseShellExecute = False})
+        Dim large As Process = Process.Start(New ProcessStartInfo("python3", "-c ""import time; x = bytearray(50000000); time.sleep(600)""") With {.UseShellExecute = False})
+        Threading.Thread.Sleep(1000)
         Dim mainForm As New Frmmain()
         mainForm.Show()
         Dim taskForm As New Form1() With {.MdiParent = mainForm}
         taskForm.Show()
         taskForm.Timer1.Enabled = False
         GetType(Form1).GetField("no_of_prooos", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(taskForm, Integer.MaxValue)
+        Dim endedRow As System.Windows.Forms.ListViewItem = taskForm.ListView1.Items.Cast(Of System.Windows.Forms.ListViewItem)().Single(Function(r) r.SubItems.Count > 10 AndAlso r.SubItems(10).Text = ended.Id.ToString())
+        Dim memory As String = endedRow.SubItems(2).Text
+        ended.Kill()
+        ended.WaitForExit()
+        Dim tick As Reflection.MethodInfo = GetType(Form1).GetMethod("Timer1_Tick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Dim inner As New Stopwatch()
         Dim closer As New System.Windows.Forms.Timer With {.Interval = 1000}
         AddHandler closer.Tick, Sub()
                                     closer.Stop()
+                                    inner.Start()
+                                    tick.Invoke(taskForm, {taskForm.Timer1, EventArgs.Empty})
+                                    inner.Stop()
                                     taskForm.Close()
                                 End Sub
         closer.Start()
         Dim took As Stopwatch = Stopwatch.StartNew()
-        GetType(Form1).GetMethod("Timer1_Tick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(taskForm, {taskForm.Timer1, EventArgs.Empty})
+        tick.Invoke(taskForm, {taskForm.Timer1, EventArgs.Empty})
+        large.Kill()
+        Assert.That(endedRow.SubItems(2).Text, Iz.EqualTo(memory), "the next process's memory went into the ended one's row")
+        Assert.That(inner.ElapsedMilliseconds, Iz.LessThan(2000), "a tick inside the tick sampled again")
         Assert.That(took.ElapsedMilliseconds, Iz.LessThan(5000))
         Assert.That(taskForm.IsDisposed And Not mainForm.IsDisposed, Iz.True)
         mainForm.Close()
