@@ -23,7 +23,7 @@ Public Class frmnetlock
         Dim s, s1 As String
         s = "<h3 class=r><a href="
         s1 = "class=l"
-        Dim sss As String = "http://www.google.co.in/search?hl=en&q=" + TextBox1.Text + "&btnG=Google+Search&meta=&aq=f&oq=&num=100"
+        Dim sss As String = "http://www.google.co.in/search?hl=en&q=" + Uri.EscapeDataString(TextBox1.Text) + "&btnG=Google+Search&meta=&aq=f&oq=&num=100"
         start1 = 0
         end1 = 0
 
@@ -41,10 +41,12 @@ Public Class frmnetlock
             pb1.Value = count
             Application.DoEvents()
             ' Each search starts at the end of the previous match, so every result is taken once.
-            ' When no marker remains, start1 becomes -1 and the loop ends after one more count.
+            ' When no marker remains, start1 becomes -1 and the loop ends after one more count;
+            ' a result with no class marker after it ends the page's results.
             start1 = sss.IndexOf(s, end1)
             If start1 <> -1 Then
                 end1 = sss.IndexOf(s1, start1 + 10)
+                If end1 = -1 Then Exit Do
                 Dim t As String = sss.Substring(start1, end1 - start1)
                 t = Replace(t, s, "")
                 t = Replace(t, """", "")
@@ -137,9 +139,10 @@ Public Class frmnetlock
                 If InStr(strLine, "203.0.113.10", CompareMethod.Text) <> 0 Then
                     ListBox1.Items.Add(Replace(strLine, "203.0.113.10", "").Trim)
                 End If
-                ' Lines that carry the second address are listed too. After Button4 saves, they
-                ' are written back with the first address, so one save moves them all to it.
-                If InStr(strLine, "127.0.0.1", CompareMethod.Text) <> 0 Then
+                ' Lines that carry the second address are listed too, but for the loopback name
+                ' localhost. After Button4 saves, they are written back with the first address, so
+                ' one save moves them all to it.
+                If InStr(strLine, "127.0.0.1", CompareMethod.Text) <> 0 AndAlso Replace(strLine, "127.0.0.1", "").Trim <> "localhost" Then
                     ListBox1.Items.Add(Replace(strLine, "127.0.0.1", "").Trim)
                 End If
             Loop
@@ -202,7 +205,7 @@ Public Class frmnetlock
     End Sub
 
     Private Function podmereurldhokao(ByVal urlta As String)
-        If InStr(urlta, "http://") = 0 Then urlta = "http://" & urlta
+        If InStr(urlta, "://") = 0 Then urlta = "http://" & urlta
         Dim geturls1 As New Uri(urlta)
         urlta = geturls1.Host
         urlta = Replace(urlta, "http://", "")
@@ -226,12 +229,12 @@ Public Class frmnetlock
     End Function
 
     ''' <summary>
-    ''' Returns 1 when ListBox1.FindString finds an entry for the text, otherwise 0. An empty list
-    ''' returns 0 before searching.
+    ''' Returns 1 when ListBox1.FindStringExact finds an entry for the text, otherwise 0. An empty
+    ''' list returns 0 before searching.
     ''' </summary>
     Public Function SrchThruKeys(ByVal sr1ch As String)
         If ListBox1.Items.Count <= 0 Then Return 0
-        Dim x1 As Integer = ListBox1.FindString(sr1ch)
+        Dim x1 As Integer = ListBox1.FindStringExact(sr1ch)
         If x1 >= 0 Then
             Return 1
         Else

@@ -352,8 +352,15 @@ Public Class QuarevexTests
     <Test>
     Public Sub InternetLockSearchesBlocksAndWritesTheHostsFile()
         Dim server As Process = Process.Start(New ProcessStartInfo("python3", Path.Combine(TestContext.CurrentContext.TestDirectory, "../../../../../stubs/search/server.py") & " 8766") With {.UseShellExecute = False})
+        ' A saved page, cut short after its last result marker, served as the search page.
+        Dim saved As String = Path.Combine(Path.GetTempPath(), "qcut-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(Path.Combine(saved, "http:", "www.google.co.in"))
+        File.WriteAllText(Path.Combine(saved, "http:", "www.google.co.in", "search"), "<h3 class=r><a href=""http://www.chessclub.example/"" class=l>Chess</a></h3><h3 class=r><a href=""http://cut.example/")
+        Dim pages As Process = Process.Start(New ProcessStartInfo("python3", "-m http.server 8767 --bind 127.0.0.1 --directory " & saved) With {.UseShellExecute = False})
         Threading.Thread.Sleep(1500)
         Try
+            Directory.CreateDirectory("/drivers/etc")
+            File.WriteAllText("/drivers/etc/hosts", "127.0.0.1 localhost" & vbLf)
             Net.WebRequest.DefaultWebProxy = New Net.WebProxy("http://127.0.0.1:8766")
             Dim netForm As New frmnetlock()
             netForm.Show()
@@ -370,25 +377,32 @@ Public Class QuarevexTests
             netForm.Button2.PerformClick()
             netForm.TextBox2.Text = "http://typed.example/page"
             Click(netForm.Button3)
-            Assert.That(netForm.ListBox1.Items.Cast(Of String)(), Iz.EqualTo({"www.chesslessons.example", "chesslessons.example", "typed.example", "www.typed.example"}))
+            netForm.TextBox2.Text = "https://secure.example/login"
+            Click(netForm.Button3)
+            Assert.That(netForm.ListBox1.Items.Cast(Of String)(), Iz.EqualTo({"www.chesslessons.example", "chesslessons.example", "typed.example", "www.typed.example", "secure.example", "www.secure.example"}))
             For Each query As String In {"recipes", "weather", "football"}
                 netForm.TextBox1.Text = query
                 Answer("OK")
                 Click(netForm.Button1)
                 Assert.That(netForm.CheckedListBox1.Items.Count, Iz.EqualTo(1), query)
             Next
-            Directory.CreateDirectory("/drivers/etc")
-            File.WriteAllText("/drivers/etc/hosts", "")
+            Net.WebRequest.DefaultWebProxy = New Net.WebProxy("http://127.0.0.1:8767")
+            netForm.TextBox1.Text = "chess"
+            Answer("OK")
+            Click(netForm.Button1)
+            Assert.That(netForm.CheckedListBox1.Items.Cast(Of String)(), Iz.EqualTo({"http://www.chessclub.example/ "}))
             Answer("OK", "No")
             Click(netForm.Button4)
             netForm.Close()
             Assert.That(File.ReadAllLines("/drivers/etc/hosts"), Has.Member("203.0.113.10 typed.example"))
             Dim reopened As New frmnetlock()
             reopened.Show()
-            Assert.That(reopened.ListBox1.Items.Count, Iz.EqualTo(4))
+            Assert.That(reopened.ListBox1.Items.Count, Iz.EqualTo(6))
             reopened.Close()
         Finally
             server.Kill()
+            pages.Kill()
+            Directory.Delete(saved, True)
         End Try
     End Sub
 
