@@ -188,6 +188,7 @@ Public Class frmlock
         Else
             Me.DataGridView1.Rows.Clear()
         End If
+        recaud.Close()
 
         Return 0
     End Function
@@ -237,6 +238,7 @@ Public Class frmlock
                 recaud.MoveNext()
             Loop
         End If
+        recaud.Close()
 
         Return 0
     End Function
@@ -571,17 +573,29 @@ Public Class frmlock
 
                 ElseIf CheckBox2.Checked = True Then
                     If RadioButton3.Checked = True Then 'write locked
-                        DirectoryExample.AddDirectorySecurity(thinfr, SystemInformation.UserDomainName & "\" & SystemInformation.UserName, FileSystemRights.Write, AccessControlType.Deny)
+                        If FILE2BLCKTYPE = "Folder" Then
+                            DirectoryExample.AddDirectorySecurity(thinfr, SystemInformation.UserDomainName & "\" & SystemInformation.UserName, FileSystemRights.Write, AccessControlType.Deny)
+                        Else
+                            DirectoryExample.AddFileSecurity(thinfr, SystemInformation.UserDomainName & "\" & SystemInformation.UserName, FileSystemRights.Write, AccessControlType.Deny)
+                        End If
                         rsdf.Fields("users").Value = SystemInformation.UserName
                         rsdf.Fields("locktype").Value = "Write"
                         rsdf.Update()
                     ElseIf RadioButton5.Checked = True Then 'Read locked
-                        DirectoryExample.AddDirectorySecurity(thinfr, SystemInformation.UserDomainName & "\" & SystemInformation.UserName, FileSystemRights.Read, AccessControlType.Deny)
+                        If FILE2BLCKTYPE = "Folder" Then
+                            DirectoryExample.AddDirectorySecurity(thinfr, SystemInformation.UserDomainName & "\" & SystemInformation.UserName, FileSystemRights.Read, AccessControlType.Deny)
+                        Else
+                            DirectoryExample.AddFileSecurity(thinfr, SystemInformation.UserDomainName & "\" & SystemInformation.UserName, FileSystemRights.Read, AccessControlType.Deny)
+                        End If
                         rsdf.Fields("users").Value = SystemInformation.UserName
                         rsdf.Fields("locktype").Value = "Read"
                         rsdf.Update()
                     ElseIf RadioButton4.Checked = True Then 'full locked
-                        DirectoryExample.AddDirectorySecurity(thinfr, SystemInformation.UserDomainName & "\" & SystemInformation.UserName, FileSystemRights.FullControl, AccessControlType.Deny)
+                        If FILE2BLCKTYPE = "Folder" Then
+                            DirectoryExample.AddDirectorySecurity(thinfr, SystemInformation.UserDomainName & "\" & SystemInformation.UserName, FileSystemRights.FullControl, AccessControlType.Deny)
+                        Else
+                            DirectoryExample.AddFileSecurity(thinfr, SystemInformation.UserDomainName & "\" & SystemInformation.UserName, FileSystemRights.FullControl, AccessControlType.Deny)
+                        End If
                         rsdf.Fields("users").Value = SystemInformation.UserName
                         rsdf.Fields("locktype").Value = "FULL"
                         rsdf.Update()
@@ -745,6 +759,7 @@ Public Class frmlock
                 DirectoryExample.RemoveFileSecurity(thinfr, SystemInformation.UserDomainName & "\" & SystemInformation.UserName, FileSystemRights.FullControl, AccessControlType.Deny)
                 DirectoryExample.RemoveFileSecurity(thinfr, SystemInformation.UserDomainName & "\" & SystemInformation.UserName, FileSystemRights.Write, AccessControlType.Deny)
                 DirectoryExample.RemoveFileSecurity(thinfr, SystemInformation.UserDomainName & "\" & SystemInformation.UserName, FileSystemRights.Read, AccessControlType.Deny)
+                MsgBox("File Un-Locked.")
 
             End If
 
@@ -1396,13 +1411,15 @@ Public Class frmlock
                 Me._Files.AddRange(BaseDirectory.GetFiles(Me._FileMask))
             Catch UnauthorizedAccessException As UnauthorizedAccessException
                 'User does not have access to this directory.
+            Catch PathTooLongException As PathTooLongException
+                'The path of this directory is too long.
             End Try
 
             'for every Sub Directory in BaseDirectory.DirectoryMask
             'recursively Call self.DoSearch
             Try
-                ' Only UnauthorizedAccessException is caught. Any other error stops the whole
-                ' search and reaches the caller.
+                ' Denied access and too long a path skip this folder's subfolders only. Any other
+                ' error stops the whole search and reaches the caller.
                 Dim CurrentDirectoryArray() As DirectoryInfo = BaseDirectory.GetDirectories(Me._DirectoryMask)
                 Me._Directories.AddRange(CurrentDirectoryArray)
                 Dim CurrentDirectory As DirectoryInfo
@@ -1411,6 +1428,8 @@ Public Class frmlock
                 Next CurrentDirectory
             Catch UnauthorizedAccessException As UnauthorizedAccessException
                 'do nothing (user does not have access)
+            Catch PathTooLongException As PathTooLongException
+                'do nothing (path too long)
             End Try
         End Sub
     End Class
