@@ -421,6 +421,8 @@ Public Class QuarevexTests
             Assert.That(File.ReadAllText(received), Iz.EqualTo(vbLf & "AK5=1" & vbLf))
         Finally
             device.Kill()
+            ' Killed, socat leaves its link, which a later pseudo-terminal of that number would answer.
+            File.Delete("COM1")
             File.Delete(received)
         End Try
     End Sub
