@@ -169,6 +169,11 @@ Public Class QuarevexTests
         taskForm.Close()
     End Sub
 
+    ''' <summary>Task Boss's row of the process, found by the Id in its column 10.</summary>
+    Private Shared Function RowOf(ByVal taskForm As Form1, ByVal p As Process) As System.Windows.Forms.ListViewItem
+        Return taskForm.ListView1.Items.Cast(Of System.Windows.Forms.ListViewItem)().Single(Function(r) r.SubItems.Count > 10 AndAlso r.SubItems(10).Text = p.Id.ToString())
+    End Function
+
     ''' <summary>Double-clicks the row as the mouse does: the pointer on it, then the list's double-click.</summary>
     Private Shared Sub DoubleClick(ByVal list As System.Windows.Forms.ListView, ByVal row As System.Windows.Forms.ListViewItem)
         row.EnsureVisible()
@@ -186,7 +191,7 @@ Public Class QuarevexTests
         taskForm.Timer1.Enabled = False
         Dim sleeper As Process = Process.Start(New ProcessStartInfo("sleep", "600") With {.UseShellExecute = False})
         taskForm.RefreshToolStripMenuItem.PerformClick()
-        Dim row As System.Windows.Forms.ListViewItem = taskForm.ListView1.Items.Cast(Of System.Windows.Forms.ListViewItem)().Single(Function(r) r.SubItems.Count > 10 AndAlso r.SubItems(10).Text = sleeper.Id.ToString())
+        Dim row As System.Windows.Forms.ListViewItem = RowOf(taskForm, sleeper)
         row.Selected = True
         Answer("OK")
         taskForm.BelowNormalToolStripMenuItem.PerformClick()
@@ -219,7 +224,7 @@ Public Class QuarevexTests
         taskForm.Show()
         taskForm.Timer1.Enabled = False
         GetType(Form1).GetField("no_of_prooos", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(taskForm, Integer.MaxValue)
-        Dim endedRow As System.Windows.Forms.ListViewItem = taskForm.ListView1.Items.Cast(Of System.Windows.Forms.ListViewItem)().Single(Function(r) r.SubItems.Count > 10 AndAlso r.SubItems(10).Text = ended.Id.ToString())
+        Dim endedRow As System.Windows.Forms.ListViewItem = RowOf(taskForm, ended)
         Dim memory As String = endedRow.SubItems(2).Text
         ended.Kill()
         ended.WaitForExit()

@@ -130,7 +130,7 @@ namespace FileSplitterUI.Tests
 			Field<TextBox>(form, "txtFolderPath").Text = folder;
 			Go(form);
 			Assert.That(shown[2], Does.StartWith("Done Merging 1500000 bytes"));
-			Assert.That(File.ReadAllBytes(folder + Path.DirectorySeparatorChar + Path.GetFileName(folder) + ".bin"), Is.EqualTo(data));
+			Assert.That(File.ReadAllBytes(Path.Combine(folder, Path.GetFileName(folder) + ".bin")), Is.EqualTo(data));
 			form.Dispose();
 			Directory.Delete(folder, true);
 		}
