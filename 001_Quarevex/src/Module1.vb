@@ -4,22 +4,21 @@ Module Module1
 
     Sub Main()
         Dim KeyStrokeOpenPrn, KeyStrokePrn, KeyStrokeClosePrn As String
-        Dim CR As Char
-        ' CR holds a line feed, not a carriage return, and each command is framed by it on both
-        ' sides.
-        CR = ControlChars.Lf
+        Dim LF As Char
+        ' Each command is framed by a line feed on both sides.
+        LF = ControlChars.Lf
 
-        KeyStrokeOpenPrn = CR & "AK5=1" & CR
-        KeyStrokePrn = CR & "AK3=1" & CR
-        KeyStrokeClosePrn = CR & "AK4=1" & CR
+        KeyStrokeOpenPrn = LF & "AK5=1" & LF
+        KeyStrokePrn = LF & "AK3=1" & LF
+        KeyStrokeClosePrn = LF & "AK4=1" & LF
         'Open Port
-        Call OutToCOM4(KeyStrokeOpenPrn, False)
+        Call OutToCOM1(KeyStrokeOpenPrn, False)
         Dim DataRead As String = ""
-        Call InFromCOM4(DataRead)
+        Call InFromCOM1(DataRead)
         If DataRead <> "" Then MsgBox(DataRead)
     End Sub
     'set and send the data to COM1 as per interfaced hardware
-    Sub OutToCOM4(ByVal serialData As String, ByVal useLineTermination As Boolean)
+    Sub OutToCOM1(ByVal serialData As String, ByVal useLineTermination As Boolean)
         Dim ComPort As SerialPort = Nothing
         Try
             ' The port settings of 9600 baud, no parity, 8 data bits and one stop bit must match
@@ -39,7 +38,7 @@ Module Module1
         End Try
     End Sub
     'read the data from serial port earlier...
-    Sub InFromCOM4(ByVal returnData As String)
+    Sub InFromCOM1(ByVal returnData As String)
         Dim ComPort As SerialPort = Nothing
         Try
             ComPort = My.Computer.Ports.OpenSerialPort("COM1", 9600, IO.Ports.Parity.None, 8, IO.Ports.StopBits.One)

@@ -10,7 +10,7 @@ Module Startup
         SplashScreen1.Timer1.Enabled = True
         Application.DoEvents()
         modranjo.Connec()
-        modranjo.baalersplash = 1
+        modranjo.loadingdone = 1
         Application.Run(Frmmain)
     End Sub
 End Module

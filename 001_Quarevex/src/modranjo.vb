@@ -10,7 +10,7 @@ Module modranjo
     Public videoEX As String
     Public picEX As String
     Public proEX As String
-    Public baalersplash As Integer
+    Public loadingdone As Integer
     Public Sub Connec()
         'Connect and if file not exists create new...
         If adcon.State = ADODB.ObjectStateEnum.adStateOpen Then adcon.Close()

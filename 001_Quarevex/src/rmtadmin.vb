@@ -8,7 +8,7 @@ Public Class rmtadmin
             ' The result of WriteToRegistry is ignored here, so a failed write shows no error.
             Call WriteToRegistry(RegistryHive.LocalMachine, "SYSTEM\CurrentControlSet\Control\Lsa", "forceguest", 0)
         Else
-            MsgBox("Wrong password!", 0 + 16)
+            MsgBox("Wrong password!", MsgBoxStyle.Critical)
             TextBox1.Text = ""
         End If
     End Sub

@@ -73,7 +73,7 @@ Public Class QuarevexTests
         Dim forms As Global.Quarevex.My.MyProject.MyForms = Global.Quarevex.My.MyProject.Forms
         forms.SplashScreen1.Show()
         forms.SplashScreen1.Timer1.Enabled = True
-        baalersplash = 1
+        loadingdone = 1
         forms.Frmmain.Show()
         Dim waited As Stopwatch = Stopwatch.StartNew()
         Do Until forms.frmlockshort.Visible OrElse waited.ElapsedMilliseconds > 10000
