@@ -14,9 +14,9 @@ Public Class Form1
     ''' <summary>
     ''' Row 0 holds x and row 1 holds y for 40 graph points, newest at index 0.
     ''' </summary>
-    Dim amaRarRay(1, 39) As Integer
+    Dim graphpoints(1, 39) As Integer
 
-    Dim no_of_prooos As Integer
+    Dim no_of_processes As Integer
 
     ''' <summary>
     ''' True while a tick samples the processor, so a tick run inside its DoEvents leaves the
@@ -50,20 +50,20 @@ Public Class Form1
 
         max = 0
         maxindex = 0
-        no_of_prooos = 0
+        no_of_processes = 0
 
         Dim actualmemory As Long = x.TotalPhysicalMemory
         ' Bytes to KB, so it shares units with the per-process figures.
         actualmemory = actualmemory / 1024
 
 
-        Dim a As Decimal
+        Dim memorypercent As Decimal
         ListView1.View = View.Details
 
         Dim pE As Process() = Process.GetProcesses()
 
-        no_of_prooos = pE.Length
-        Label1.Text = "Processes:" & no_of_prooos
+        no_of_processes = pE.Length
+        Label1.Text = "Processes:" & no_of_processes
 
         For count = 0 To pE.Length - 1
 
@@ -91,8 +91,8 @@ Public Class Form1
 
                     ' Both values are in KB, so the units cancel; 83,886 K of 8,388,608 K gives
                     ' about 1.00 percent.
-                    a = 100 / actualmemory * memorytouse
-                    ListView1.Items(count).SubItems.Add(Decimal.Round(a, 2) & "%")
+                    memorypercent = 100 / actualmemory * memorytouse
+                    ListView1.Items(count).SubItems.Add(Decimal.Round(memorypercent, 2) & "%")
 
                     ListView1.Items(count).SubItems.Add(pE(count).StartTime)
 
@@ -106,7 +106,6 @@ Public Class Form1
                     ListView1.Items(count).SubItems.Add(pE(count).PrivilegedProcessorTime.ToString)
 
                 Catch ex As Exception
-                    Dim s As String = ProcessNameOf(pE(count))
                     If ProcessNameOf(pE(count)) = "System" Then
                         ListView1.Items(count).ForeColor = System.Drawing.Color.Green
                     ElseIf ProcessNameOf(pE(count)) = "Idle" Then
@@ -162,7 +161,7 @@ Public Class Form1
 
     Private Sub RefreshToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RefreshToolStripMenuItem.Click
 
-        refreshercodefunctioN()
+        refreshprocesses()
 
     End Sub
 
@@ -171,7 +170,7 @@ Public Class Form1
     ''' Rebuilds rows only, and the columns from Form1_Load remain. The return value carries no
     ''' information.
     ''' </summary>
-    Public Function refreshercodefunctioN()
+    Public Function refreshprocesses()
 
         ListView1.Items.Clear()
 
@@ -189,15 +188,15 @@ Public Class Form1
         actualmemory = actualmemory / 1024
 
 
-        Dim a As Decimal
+        Dim memorypercent As Decimal
 
         ListView1.View = View.Details
 
         Dim pE As Process() = Process.GetProcesses()
 
-        no_of_prooos = pE.Length
+        no_of_processes = pE.Length
 
-        Label1.Text = "Processes:" & no_of_prooos
+        Label1.Text = "Processes:" & no_of_processes
 
         For count = 0 To pE.Length - 1
 
@@ -219,8 +218,8 @@ Public Class Form1
                     ListView1.Items(count).SubItems.Add(memorytouse & "K")
                     ListView1.Items(count).SubItems.Add(pE(count).PeakVirtualMemorySize64 / 1024 & "K")
 
-                    a = 100 / actualmemory * memorytouse
-                    ListView1.Items(count).SubItems.Add(Decimal.Round(a, 2) & "%")
+                    memorypercent = 100 / actualmemory * memorytouse
+                    ListView1.Items(count).SubItems.Add(Decimal.Round(memorypercent, 2) & "%")
 
                     ListView1.Items(count).SubItems.Add(pE(count).StartTime)
 
@@ -234,7 +233,6 @@ Public Class Form1
                     ListView1.Items(count).SubItems.Add(pE(count).PrivilegedProcessorTime.ToString)
 
                 Catch ex As Exception
-                    Dim s As String = ProcessNameOf(pE(count))
                     If ProcessNameOf(pE(count)) = "System" Then
                         ListView1.Items(count).ForeColor = System.Drawing.Color.Green
                     ElseIf ProcessNameOf(pE(count)) = "Idle" Then
@@ -282,8 +280,8 @@ Public Class Form1
         actualmemoryN = actualmemoryN / 1024
 
 
-        Dim executerate As Decimal
-        Dim downturnrate As Decimal
+        Dim cpupercent As Decimal
+        Dim memorypercent As Decimal
 
 
         ' actualmemoryN is in KB, so dividing again gives MB; 8,388,608 K shows as 8192.
@@ -296,8 +294,8 @@ Public Class Form1
 
         ' A rise in the process count triggers a full rebuild. Otherwise each process's row is
         ' found by its Id, and just memory and percentage are rewritten.
-        If no_of_prooos < pEN.Length Then
-            refreshercodefunctioN()
+        If no_of_processes < pEN.Length Then
+            refreshprocesses()
         Else
             For count2 = 0 To pEN.Length - 1
                 If ProcessNameOf(pEN(count2)) <> "System" Or ProcessNameOf(pEN(count2)) <> "Idle" Then
@@ -307,13 +305,13 @@ Public Class Form1
                         Dim memorytouse As Long
                         memorytouse = pEN(count2).WorkingSet64 / 1024
 
-                        downturnrate = 100 / actualmemoryN * memorytouse
+                        memorypercent = 100 / actualmemoryN * memorytouse
 
                         ' Rows at or below 4000 K keep their previous values.
                         If memorytouse > 4000 Then
                             row.SubItems.Item(2).Text = memorytouse & "K"
 
-                            row.SubItems.Item(4).Text = Decimal.Round(downturnrate, 2) & "%"
+                            row.SubItems.Item(4).Text = Decimal.Round(memorypercent, 2) & "%"
                             ListView1.Update()
                         End If
 
@@ -338,23 +336,23 @@ Public Class Form1
             ' loop stops.
             For i As Integer = 0 To 100
 
-                executerate = pc.NextValue()
+                cpupercent = pc.NextValue()
 
                 ' drawgraph takes an Integer, so the rounded value is converted again, to a whole
                 ' percent.
-                drawgraph(Decimal.Round(executerate, 1))
+                drawgraph(Decimal.Round(cpupercent, 1))
                 If IsDisposed Then Exit For
                 ' The first NextValue of a rate counter returns 0, so a zero does not overwrite
                 ' the label.
-                If executerate <> 0 Then
-                    ToolStripStatusLabel2.Text = Decimal.Round(executerate, 1)
+                If cpupercent <> 0 Then
+                    ToolStripStatusLabel2.Text = Decimal.Round(cpupercent, 1)
                 End If
 
                 System.Threading.Thread.Sleep(400)
                 ' ProgressBar defaults to a range of 0 to 100, matching a percentage; a reading
                 ' outside it, such as the small negative values Mono's counter gives, is held at
                 ' the nearer end.
-                pb1.Value = Math.Max(pb1.Minimum, Math.Min(pb1.Maximum, Decimal.Round(executerate, 1)))
+                pb1.Value = Math.Max(pb1.Minimum, Math.Min(pb1.Maximum, Decimal.Round(cpupercent, 1)))
                 Application.DoEvents()
                 If IsDisposed Then Exit For
             Next
@@ -383,32 +381,30 @@ Public Class Form1
             Timer1.Enabled = False
             If Not IsNothing(lits.SubItems(2).Text) Then
 
-                Dim se As Integer = MsgBox("End Task " & lits.SubItems(1).Text & " with Process ID: " & lits.SubItems(10).Text & " ?", MsgBoxStyle.YesNo)
+                Dim answer As Integer = MsgBox("End Task " & lits.SubItems(1).Text & " with Process ID: " & lits.SubItems(10).Text & " ?", MsgBoxStyle.YesNo)
 
-                ' 6 is MsgBoxResult.Yes.
-                If se = 6 Then
+                If answer = MsgBoxResult.Yes Then
                     Try
-                        Dim procID = Process.GetProcessById(Integer.Parse(lits.SubItems(10).Text))
+                        Dim proc = Process.GetProcessById(Integer.Parse(lits.SubItems(10).Text))
 
                         Dim processName As String
-                        processName = procID.ProcessName
+                        processName = proc.ProcessName
 
-                        procID.Kill()
+                        proc.Kill()
 
                         ' Blocks until the process has exited before reporting it ended.
-                        procID.WaitForExit()
+                        proc.WaitForExit()
 
                         MsgBox(processName & " Ended!")
                         ' Keeps the count equal to the live process count, so the next tick does not
                         ' see a rise and rebuild.
-                        no_of_prooos = no_of_prooos - 1
-                        Label1.Text = "Processes:" & no_of_prooos
+                        no_of_processes = no_of_processes - 1
+                        Label1.Text = "Processes:" & no_of_processes
 
                         ' With FullRowSelect, double-clicking selects the clicked row, so this removes
                         ' the ended process from the list.
                         If ListView1.SelectedIndices.Count > 0 Then
-                            Dim selectedIndex As Object = ListView1.SelectedIndices(0)
-                            ListView1.Items.RemoveAt(selectedIndex)
+                            ListView1.Items.RemoveAt(ListView1.SelectedIndices(0))
                         End If
                     Catch ex As Exception
                         MessageBox.Show(ex.ToString)
@@ -430,8 +426,8 @@ Public Class Form1
         For count13 = 0 To 38
             ' Shifts every point one slot toward index 39, moving it 20 px right. Counting down
             ' reads each slot before it is overwritten, and the oldest point drops off.
-            amaRarRay(0, 39 - count13) = amaRarRay(0, 38 - count13) + 20
-            amaRarRay(1, 39 - count13) = amaRarRay(1, 38 - count13)
+            graphpoints(0, 39 - count13) = graphpoints(0, 38 - count13) + 20
+            graphpoints(1, 39 - count13) = graphpoints(1, 38 - count13)
         Next
 
 
@@ -446,8 +442,8 @@ Public Class Form1
 
         count1 = 0
 
-        amaRarRay(0, 0) = x1
-        amaRarRay(1, 0) = y1
+        graphpoints(0, 0) = x1
+        graphpoints(1, 0) = y1
 
         img = New Drawing.Bitmap(picb.Width, picb.Height)
 
@@ -456,7 +452,7 @@ Public Class Form1
         For count1 = 0 To 39
 
             On Error Resume Next
-            g.DrawLine(myPen, amaRarRay(0, count1), amaRarRay(1, count1), amaRarRay(0, count1 + 1), amaRarRay(1, count1 + 1))
+            g.DrawLine(myPen, graphpoints(0, count1), graphpoints(1, count1), graphpoints(0, count1 + 1), graphpoints(1, count1 + 1))
 
             Application.DoEvents()
 
@@ -473,7 +469,6 @@ Public Class Form1
         ColorDialog1.ShowDialog()
         myPen.Width = 3
         myPen.Color = ColorDialog1.Color
-        myPen.Clone()
 
     End Sub
 
@@ -527,9 +522,9 @@ Public Class Form1
 
             ' The text is converted to Integer implicitly; a non-numeric value throws and is shown
             ' by the Catch.
-            Dim Actual_Num As Integer = ListView1.SelectedItems(0).SubItems(10).Text.ToString
-            Dim ProcessID As Process = Process.GetProcessById(Actual_Num, mcname)
-            ProcessID.Kill()
+            Dim pid As Integer = ListView1.SelectedItems(0).SubItems(10).Text
+            Dim proc As Process = Process.GetProcessById(pid, mcname)
+            proc.Kill()
 
         Catch ex As Exception
             MessageBox.Show(ex.ToString)
@@ -542,10 +537,10 @@ Public Class Form1
         Try
 
             ' With no row selected, SelectedItems(0) throws and the Catch shows it.
-            Dim Actual_Num As Integer = ListView1.SelectedItems(0).SubItems(10).Text.ToString
+            Dim pid As Integer = ListView1.SelectedItems(0).SubItems(10).Text
 
-            Dim ProcessID As Process = Process.GetProcessById(Actual_Num, mcname)
-            ProcessID.PriorityClass = ProcessPriorityClass.High
+            Dim proc As Process = Process.GetProcessById(pid, mcname)
+            proc.PriorityClass = ProcessPriorityClass.High
 
 
         Catch ex As Exception
@@ -558,10 +553,10 @@ Public Class Form1
 
         Try
 
-            Dim Actual_Num As Integer = ListView1.SelectedItems(0).SubItems(10).Text.ToString
+            Dim pid As Integer = ListView1.SelectedItems(0).SubItems(10).Text
 
-            Dim ProcessID As Process = Process.GetProcessById(Actual_Num, mcname)
-            ProcessID.PriorityClass = ProcessPriorityClass.AboveNormal
+            Dim proc As Process = Process.GetProcessById(pid, mcname)
+            proc.PriorityClass = ProcessPriorityClass.AboveNormal
 
 
         Catch ex As Exception
@@ -575,11 +570,11 @@ Public Class Form1
 
         Try
 
-            Dim Actual_Num As Integer = ListView1.SelectedItems(0).SubItems(10).Text.ToString
+            Dim pid As Integer = ListView1.SelectedItems(0).SubItems(10).Text
 
 
-            Dim ProcessID As Process = Process.GetProcessById(Actual_Num, mcname)
-            ProcessID.PriorityClass = ProcessPriorityClass.BelowNormal
+            Dim proc As Process = Process.GetProcessById(pid, mcname)
+            proc.PriorityClass = ProcessPriorityClass.BelowNormal
 
 
         Catch ex As Exception
@@ -594,11 +589,11 @@ Public Class Form1
 
         Try
 
-            Dim Actual_Num As Integer = ListView1.SelectedItems(0).SubItems(10).Text.ToString
+            Dim pid As Integer = ListView1.SelectedItems(0).SubItems(10).Text
 
 
-            Dim ProcessID As Process = Process.GetProcessById(Actual_Num, mcname)
-            ProcessID.PriorityClass = ProcessPriorityClass.Normal
+            Dim proc As Process = Process.GetProcessById(pid, mcname)
+            proc.PriorityClass = ProcessPriorityClass.Normal
 
 
         Catch ex As Exception
@@ -611,12 +606,12 @@ Public Class Form1
 
         Try
 
-            Dim Actual_Num As Integer = ListView1.SelectedItems(0).SubItems(10).Text.ToString
+            Dim pid As Integer = ListView1.SelectedItems(0).SubItems(10).Text
 
 
-            Dim ProcessID As Process = Process.GetProcessById(Actual_Num, mcname)
+            Dim proc As Process = Process.GetProcessById(pid, mcname)
             ' The Low menu item maps to the Idle priority class.
-            ProcessID.PriorityClass = ProcessPriorityClass.Idle
+            proc.PriorityClass = ProcessPriorityClass.Idle
 
 
         Catch ex As Exception
@@ -630,13 +625,13 @@ Public Class Form1
 
         Try
 
-            Dim Actual_Num As Integer = ListView1.SelectedItems(0).SubItems(10).Text.ToString
+            Dim pid As Integer = ListView1.SelectedItems(0).SubItems(10).Text
 
 
 
-            Dim ProcessID As Process = Process.GetProcessById(Actual_Num, mcname)
+            Dim proc As Process = Process.GetProcessById(pid, mcname)
             ' Without the privilege to raise priority, Windows may apply High instead of RealTime.
-            ProcessID.PriorityClass = ProcessPriorityClass.RealTime
+            proc.PriorityClass = ProcessPriorityClass.RealTime
 
 
         Catch ex As Exception

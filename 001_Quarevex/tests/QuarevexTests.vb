@@ -223,7 +223,7 @@ Public Class QuarevexTests
         Dim taskForm As New Form1() With {.MdiParent = mainForm}
         taskForm.Show()
         taskForm.Timer1.Enabled = False
-        GetType(Form1).GetField("no_of_prooos", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(taskForm, Integer.MaxValue)
+        GetType(Form1).GetField("no_of_processes", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(taskForm, Integer.MaxValue)
         Dim endedRow As System.Windows.Forms.ListViewItem = RowOf(taskForm, ended)
         Dim memory As String = endedRow.SubItems(2).Text
         ended.Kill()
