@@ -23,14 +23,14 @@ Public Class frmnetlock
         Dim s, s1 As String
         s = "<h3 class=r><a href="
         s1 = "class=l"
-        Dim sss As String = "http://www.google.co.in/search?hl=en&q=" + Uri.EscapeDataString(TextBox1.Text) + "&btnG=Google+Search&meta=&aq=f&oq=&num=100"
+        Dim page As String = "http://www.google.co.in/search?hl=en&q=" + Uri.EscapeDataString(TextBox1.Text) + "&btnG=Google+Search&meta=&aq=f&oq=&num=100"
         start1 = 0
         end1 = 0
 
         Application.DoEvents()
         ' GetUrl returns "" on any failure. The loop then finds nothing and the user sees "No
         ' Search Results!!".
-        sss = GetUrl(sss)
+        page = GetUrl(page)
         ' The bar runs 0 to 100 and advances once per loop pass.
         pb1.Minimum = 0
         pb1.Maximum = 100
@@ -43,11 +43,11 @@ Public Class frmnetlock
             ' Each search starts at the end of the previous match, so every result is taken once.
             ' When no marker remains, start1 becomes -1 and the loop ends after one more count;
             ' a result with no class marker after it ends the page's results.
-            start1 = sss.IndexOf(s, end1)
+            start1 = page.IndexOf(s, end1)
             If start1 <> -1 Then
-                end1 = sss.IndexOf(s1, start1 + 10)
+                end1 = page.IndexOf(s1, start1 + 10)
                 If end1 = -1 Then Exit Do
-                Dim t As String = sss.Substring(start1, end1 - start1)
+                Dim t As String = page.Substring(start1, end1 - start1)
                 t = Replace(t, s, "")
                 t = Replace(t, """", "")
                 CheckedListBox1.Items.Add(t)
@@ -108,9 +108,9 @@ Public Class frmnetlock
         Do While stopper <> CheckedListBox1.Items.Count
             If CheckedListBox1.GetItemChecked(stopper) = True Then
                 ' Removes the scheme only. The path and any trailing text are dropped later when
-                ' podmereurldhokao takes the Uri host.
+                ' addblockedsite takes the Uri host.
                 setsite = Replace(CheckedListBox1.Items(stopper).ToString, "http://", "")
-                podmereurldhokao(setsite)
+                addblockedsite(setsite)
             End If
             stopper = stopper + 1
         Loop
@@ -125,12 +125,12 @@ Public Class frmnetlock
     Private Sub frmnetlock_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Reads the hosts file under the system directory. When the file is missing, the list
         ' simply stays empty.
-        Dim dgsfnam As String = Environment.SystemDirectory + "\drivers\etc\hosts"
+        Dim hostspath As String = Environment.SystemDirectory + "\drivers\etc\hosts"
         Dim strLine As String
         Dim iFile As System.IO.StreamReader
-        Dim dgsfls As Boolean = System.IO.File.Exists(dgsfnam)
-        If dgsfls = True Then
-            iFile = System.IO.File.OpenText(dgsfnam)
+        Dim hostsexists As Boolean = System.IO.File.Exists(hostspath)
+        If hostsexists = True Then
+            iFile = System.IO.File.OpenText(hostspath)
             Do While iFile.Peek <> -1
                 strLine = iFile.ReadLine()
                 ' Any line containing this address, anywhere and in any case, becomes an entry
@@ -155,40 +155,40 @@ Public Class frmnetlock
     ''' addresses when the form loaded is not written back.
     ''' </summary>
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
-        Dim dgsfnam As String = Environment.SystemDirectory + "\drivers\etc\hosts"
+        Dim hostspath As String = Environment.SystemDirectory + "\drivers\etc\hosts"
         ' Clears the read-only attribute first because this method leaves the file read-only and
         ' the delete below would fail on it.
-        FileSystem.SetAttr(dgsfnam, vbNormal)
-        Dim dgsifile As New System.IO.FileInfo(dgsfnam)
-        dgsifile.Delete()
-        Dim dgsofile As IO.TextWriter
-        dgsofile = IO.File.CreateText(dgsfnam)
-        dgsofile.WriteLine("# Quarevex Blocked Websites!!")
-        dgsofile.WriteLine("")
+        FileSystem.SetAttr(hostspath, vbNormal)
+        Dim hostsinfo As New System.IO.FileInfo(hostspath)
+        hostsinfo.Delete()
+        Dim hostswriter As IO.TextWriter
+        hostswriter = IO.File.CreateText(hostspath)
+        hostswriter.WriteLine("# Quarevex Blocked Websites!!")
+        hostswriter.WriteLine("")
         If ListBox1.Items.Count >= 1 Then
-            Dim dgsrch As Integer
+            Dim entry As Integer
             ' One line per entry in list order. The counter starts at 0 because Integer variables
             ' default to 0.
-            Do Until dgsrch = ListBox1.Items.Count
-                dgsofile.WriteLine("203.0.113.10" + " " + ListBox1.Items(dgsrch).ToString)
-                dgsrch = dgsrch + 1
+            Do Until entry = ListBox1.Items.Count
+                hostswriter.WriteLine("203.0.113.10" + " " + ListBox1.Items(entry).ToString)
+                entry = entry + 1
             Loop
         Else
             ' An empty list still writes a well-formed file: the header and footer comments around
             ' blank lines.
-            dgsofile.WriteLine("")
+            hostswriter.WriteLine("")
         End If
-        dgsofile.WriteLine("")
-        dgsofile.WriteLine("# Quarevex Blocked Websites List Ends Here!!")
-        dgsofile.Flush()
-        dgsofile.Close()
+        hostswriter.WriteLine("")
+        hostswriter.WriteLine("# Quarevex Blocked Websites List Ends Here!!")
+        hostswriter.Flush()
+        hostswriter.Close()
         ' Set read-only again so the next save passes through the SetAttr above. The list only
         ' takes effect after the prompted restart.
-        FileSystem.SetAttr(dgsfnam, vbReadOnly)
+        FileSystem.SetAttr(hostspath, vbReadOnly)
         MsgBox("List Updated.")
-        Dim yh As Integer
-        yh = MsgBox("You Need to Restart your computer for the changes you made, to take effect. Restart Now?", MsgBoxStyle.YesNo)
-        If yh = MsgBoxResult.Yes Then
+        Dim answer As Integer
+        answer = MsgBox("You Need to Restart your computer for the changes you made, to take effect. Restart Now?", MsgBoxStyle.YesNo)
+        If answer = MsgBoxResult.Yes Then
             ' Restarts at once with no delay. End then stops this program without running further
             ' event code.
             Shell("shutdown.exe -r -t 0", AppWinStyle.MinimizedFocus)
@@ -200,29 +200,29 @@ Public Class frmnetlock
         TextBox2.Text = Trim(TextBox2.Text)
         ' Blank input is ignored. Otherwise the box is cleared after the entry is added.
         If TextBox2.Text = "" Then Exit Sub
-        podmereurldhokao(TextBox2.Text)
+        addblockedsite(TextBox2.Text)
         TextBox2.Text = ""
     End Sub
 
-    Private Function podmereurldhokao(ByVal urlta As String)
-        If InStr(urlta, "://") = 0 Then urlta = "http://" & urlta
-        Dim geturls1 As New Uri(urlta)
-        urlta = geturls1.Host
-        urlta = Replace(urlta, "http://", "")
-        If InStr(urlta, "www.") = 1 Then
-            If SrchThruKeys(urlta) = 0 Then
-                ListBox1.Items.Add(urlta)
+    Private Function addblockedsite(ByVal url As String)
+        If InStr(url, "://") = 0 Then url = "http://" & url
+        Dim siteuri As New Uri(url)
+        url = siteuri.Host
+        url = Replace(url, "http://", "")
+        If InStr(url, "www.") = 1 Then
+            If SrchThruKeys(url) = 0 Then
+                ListBox1.Items.Add(url)
             End If
-            urlta = Replace(urlta, "www.", "")
-            If SrchThruKeys(urlta) = 0 Then
-                ListBox1.Items.Add(urlta)
+            url = Replace(url, "www.", "")
+            If SrchThruKeys(url) = 0 Then
+                ListBox1.Items.Add(url)
             End If
         Else
-            If SrchThruKeys(urlta) = 0 Then
-                ListBox1.Items.Add(urlta)
+            If SrchThruKeys(url) = 0 Then
+                ListBox1.Items.Add(url)
             End If
-            If SrchThruKeys("www." & urlta) = 0 Then
-                ListBox1.Items.Add("www." & urlta)
+            If SrchThruKeys("www." & url) = 0 Then
+                ListBox1.Items.Add("www." & url)
             End If
         End If
         Return 0
@@ -232,9 +232,9 @@ Public Class frmnetlock
     ''' Returns 1 when ListBox1.FindStringExact finds an entry for the text, otherwise 0. An empty
     ''' list returns 0 before searching.
     ''' </summary>
-    Public Function SrchThruKeys(ByVal sr1ch As String)
+    Public Function SrchThruKeys(ByVal site As String)
         If ListBox1.Items.Count <= 0 Then Return 0
-        Dim x1 As Integer = ListBox1.FindStringExact(sr1ch)
+        Dim x1 As Integer = ListBox1.FindStringExact(site)
         If x1 >= 0 Then
             Return 1
         Else
@@ -245,14 +245,14 @@ Public Class frmnetlock
     Private Sub ListBox1_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListBox1.DoubleClick
         ' Guard so a double-click on an empty list or with no selection does nothing.
         If ListBox1.Items.Count <= 0 OrElse ListBox1.SelectedIndex < 0 Then Exit Sub
-        Dim rem10 As String = CStr(ListBox1.Items(ListBox1.SelectedIndex))
-        Dim h As Integer
-        h = MsgBox("Do you want to remove " & rem10 & " from the list of BLOCKED WEBSITES ?", MsgBoxStyle.YesNo)
-        If h = MsgBoxResult.Yes Then
+        Dim site As String = CStr(ListBox1.Items(ListBox1.SelectedIndex))
+        Dim answer As Integer
+        answer = MsgBox("Do you want to remove " & site & " from the list of BLOCKED WEBSITES ?", MsgBoxStyle.YesNo)
+        If answer = MsgBoxResult.Yes Then
             ' Remove deletes the first item equal to this text. The confirmation shows the same
             ' text.
-            ListBox1.Items.Remove(rem10)
-            MsgBox("Removed : " & rem10, MsgBoxStyle.Information)
+            ListBox1.Items.Remove(site)
+            MsgBox("Removed : " & site, MsgBoxStyle.Information)
         End If
     End Sub
 
@@ -455,13 +455,13 @@ Public Class frmnetlock
 
     Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
         Dim arrlist As New ArrayList
-        Dim orkutarrlist As New ArrayList
+        Dim blockarrlist As New ArrayList
         arrlist.Clear()
-        orkutarrlist.Clear()
+        blockarrlist.Clear()
         If CheckedListBox2.Items.Count > 0 Then
-            Dim theitemss As Object
-            For Each theitemss In CheckedListBox2.CheckedItems
-                arrlist.Add(theitemss)
+            Dim item As Object
+            For Each item In CheckedListBox2.CheckedItems
+                arrlist.Add(item)
             Next
         End If
         If arrlist.Count > 0 Then
@@ -469,222 +469,222 @@ Public Class frmnetlock
             ' names added in ListBox2_SelectedValueChanged, or a checked preset adds nothing.
             If arrlist.Contains("orkut.com") Then
                 'orkut.com
-                orkutarrlist.Add("www.orkut.com")
-                orkutarrlist.Add("www.orkut.co.in")
-                orkutarrlist.Add("www.orkut.com.br")
-                orkutarrlist.Add("orkut.com")
-                orkutarrlist.Add("orkut.co.in")
-                orkutarrlist.Add("orkut.com.br")
-                orkutarrlist.Add("m.orkut.com")
-                orkutarrlist.Add("en.blog.orkut.com")
-                orkutarrlist.Add("blog.orkut.com")
+                blockarrlist.Add("www.orkut.com")
+                blockarrlist.Add("www.orkut.co.in")
+                blockarrlist.Add("www.orkut.com.br")
+                blockarrlist.Add("orkut.com")
+                blockarrlist.Add("orkut.co.in")
+                blockarrlist.Add("orkut.com.br")
+                blockarrlist.Add("m.orkut.com")
+                blockarrlist.Add("en.blog.orkut.com")
+                blockarrlist.Add("blog.orkut.com")
 
             End If
             If arrlist.Contains("facebook.com") Then
                 'facebook.com
-                orkutarrlist.Add("apps.facebook.com")
-                orkutarrlist.Add("www.facebook.com")
-                orkutarrlist.Add("www.facebook.jp")
-                orkutarrlist.Add("www.facebook.dk")
-                orkutarrlist.Add("www.facebook.no")
-                orkutarrlist.Add("facebook.com")
-                orkutarrlist.Add("facebook.jp")
-                orkutarrlist.Add("facebook.dk")
-                orkutarrlist.Add("facebook.no")
-                orkutarrlist.Add("blog.facebook.com")
-                orkutarrlist.Add("blog.facebook.dk")
-                orkutarrlist.Add("blog.facebook.no")
-                orkutarrlist.Add("blog.facebook.jp")
-                orkutarrlist.Add("m.facebook.com")
-                orkutarrlist.Add("no.facebook.com")
-                orkutarrlist.Add("login.facebook.com")
-                orkutarrlist.Add("platform.ak.facebook.com")
+                blockarrlist.Add("apps.facebook.com")
+                blockarrlist.Add("www.facebook.com")
+                blockarrlist.Add("www.facebook.jp")
+                blockarrlist.Add("www.facebook.dk")
+                blockarrlist.Add("www.facebook.no")
+                blockarrlist.Add("facebook.com")
+                blockarrlist.Add("facebook.jp")
+                blockarrlist.Add("facebook.dk")
+                blockarrlist.Add("facebook.no")
+                blockarrlist.Add("blog.facebook.com")
+                blockarrlist.Add("blog.facebook.dk")
+                blockarrlist.Add("blog.facebook.no")
+                blockarrlist.Add("blog.facebook.jp")
+                blockarrlist.Add("m.facebook.com")
+                blockarrlist.Add("no.facebook.com")
+                blockarrlist.Add("login.facebook.com")
+                blockarrlist.Add("platform.ak.facebook.com")
 
             End If
             If arrlist.Contains("myspace.com") Then
                 'myspace.com
-                orkutarrlist.Add("www.myspace.com")
-                orkutarrlist.Add("myspace.com")
-                orkutarrlist.Add("in.myspace.com")
-                orkutarrlist.Add("au.myspace.com")
-                orkutarrlist.Add("at.myspace.com")
-                orkutarrlist.Add("vids.myspace.com")
-                orkutarrlist.Add("groups.myspace.com")
-                orkutarrlist.Add("music.myspace.com")
-                orkutarrlist.Add("uk.myspace.com")
-                orkutarrlist.Add("signups.myspace.com")
-                orkutarrlist.Add("developer.myspace.com")
-                orkutarrlist.Add("latino.myspace.com")
-                orkutarrlist.Add("jobs.myspace.com")
-                orkutarrlist.Add("it.myspace.com")
-                orkutarrlist.Add("profile.myspace.com")
-                orkutarrlist.Add("us.myspace.com")
-                orkutarrlist.Add("uk.myspace.com")
-                orkutarrlist.Add("cn.profile.myspace.com")
-                orkutarrlist.Add("collect.myspace.com")
-                orkutarrlist.Add("be.myspace.com")
-                orkutarrlist.Add("celebrity.myspace.com")
-                orkutarrlist.Add("film.myspace.com")
-                orkutarrlist.Add("la.myspace.com")
-                orkutarrlist.Add("myspace.co.kr")
-                orkutarrlist.Add("myspace.de")
-                orkutarrlist.Add("myspace.fr")
+                blockarrlist.Add("www.myspace.com")
+                blockarrlist.Add("myspace.com")
+                blockarrlist.Add("in.myspace.com")
+                blockarrlist.Add("au.myspace.com")
+                blockarrlist.Add("at.myspace.com")
+                blockarrlist.Add("vids.myspace.com")
+                blockarrlist.Add("groups.myspace.com")
+                blockarrlist.Add("music.myspace.com")
+                blockarrlist.Add("uk.myspace.com")
+                blockarrlist.Add("signups.myspace.com")
+                blockarrlist.Add("developer.myspace.com")
+                blockarrlist.Add("latino.myspace.com")
+                blockarrlist.Add("jobs.myspace.com")
+                blockarrlist.Add("it.myspace.com")
+                blockarrlist.Add("profile.myspace.com")
+                blockarrlist.Add("us.myspace.com")
+                blockarrlist.Add("uk.myspace.com")
+                blockarrlist.Add("cn.profile.myspace.com")
+                blockarrlist.Add("collect.myspace.com")
+                blockarrlist.Add("be.myspace.com")
+                blockarrlist.Add("celebrity.myspace.com")
+                blockarrlist.Add("film.myspace.com")
+                blockarrlist.Add("la.myspace.com")
+                blockarrlist.Add("myspace.co.kr")
+                blockarrlist.Add("myspace.de")
+                blockarrlist.Add("myspace.fr")
             End If
             If arrlist.Contains("twitter.com") Then
                 'twitter.com
-                orkutarrlist.Add("api.twitter.com")
-                orkutarrlist.Add("www.twitter.com")
-                orkutarrlist.Add("twitter.com")
-                orkutarrlist.Add("Help.twitter.com")
-                orkutarrlist.Add("explore.twitter.com")
-                orkutarrlist.Add("dev.twitter.com")
-                orkutarrlist.Add("twitthis.com")
-                orkutarrlist.Add("blog.twitter.com")
+                blockarrlist.Add("api.twitter.com")
+                blockarrlist.Add("www.twitter.com")
+                blockarrlist.Add("twitter.com")
+                blockarrlist.Add("Help.twitter.com")
+                blockarrlist.Add("explore.twitter.com")
+                blockarrlist.Add("dev.twitter.com")
+                blockarrlist.Add("twitthis.com")
+                blockarrlist.Add("blog.twitter.com")
             End If
             If arrlist.Contains("bebo.com") Then
                 'bebo.com
-                orkutarrlist.Add("api.bebo.com")
-                orkutarrlist.Add("app.bebo.com")
-                orkutarrlist.Add("www.bebo.com")
-                orkutarrlist.Add("bebo.com")
-                orkutarrlist.Add("bebo(-inc.com)")
-                orkutarrlist.Add("bebo.co.nz")
-                orkutarrlist.Add("bebo.co.uk")
-                orkutarrlist.Add("bebo.com.au")
-                orkutarrlist.Add("bebo.jp")
-                orkutarrlist.Add("m.bebo.com")
-                orkutarrlist.Add("bebo2nd.com")
-                orkutarrlist.Add("beboband.com")
-                orkutarrlist.Add("bebobands.com")
-                orkutarrlist.Add("bebobar.com")
-                orkutarrlist.Add("bebocdn.net")
-                orkutarrlist.Add("bebocities.com")
-                orkutarrlist.Add("bebocollege.com")
-                orkutarrlist.Add("beboed.com")
-                orkutarrlist.Add("beboers.com")
-                orkutarrlist.Add("beboframe.com")
-                orkutarrlist.Add("beboing.com")
-                orkutarrlist.Add("beboland.com")
-                orkutarrlist.Add("bebopub.com")
-                orkutarrlist.Add("mobebo.com")
-                orkutarrlist.Add("skin.bebo.com")
-                orkutarrlist.Add("o.bebo.com")
-                orkutarrlist.Add("uk.bebo2nd.com")
-                orkutarrlist.Add("up.bebo2nd.com")
-                orkutarrlist.Add("upload.bebo.com")
-                orkutarrlist.Add("upload.bebo2nd.com")
+                blockarrlist.Add("api.bebo.com")
+                blockarrlist.Add("app.bebo.com")
+                blockarrlist.Add("www.bebo.com")
+                blockarrlist.Add("bebo.com")
+                blockarrlist.Add("bebo(-inc.com)")
+                blockarrlist.Add("bebo.co.nz")
+                blockarrlist.Add("bebo.co.uk")
+                blockarrlist.Add("bebo.com.au")
+                blockarrlist.Add("bebo.jp")
+                blockarrlist.Add("m.bebo.com")
+                blockarrlist.Add("bebo2nd.com")
+                blockarrlist.Add("beboband.com")
+                blockarrlist.Add("bebobands.com")
+                blockarrlist.Add("bebobar.com")
+                blockarrlist.Add("bebocdn.net")
+                blockarrlist.Add("bebocities.com")
+                blockarrlist.Add("bebocollege.com")
+                blockarrlist.Add("beboed.com")
+                blockarrlist.Add("beboers.com")
+                blockarrlist.Add("beboframe.com")
+                blockarrlist.Add("beboing.com")
+                blockarrlist.Add("beboland.com")
+                blockarrlist.Add("bebopub.com")
+                blockarrlist.Add("mobebo.com")
+                blockarrlist.Add("skin.bebo.com")
+                blockarrlist.Add("o.bebo.com")
+                blockarrlist.Add("uk.bebo2nd.com")
+                blockarrlist.Add("up.bebo2nd.com")
+                blockarrlist.Add("upload.bebo.com")
+                blockarrlist.Add("upload.bebo2nd.com")
             End If
             If arrlist.Contains("digg.com") Then
-                orkutarrlist.Add("www.digg.com")
+                blockarrlist.Add("www.digg.com")
             End If
             If arrlist.Contains("reddit.com") Then
-                orkutarrlist.Add("www.reddit.com")
+                blockarrlist.Add("www.reddit.com")
 
             End If
             If arrlist.Contains("stumbleupon.com") Then
-                orkutarrlist.Add("www.stumbleupon.com")
+                blockarrlist.Add("www.stumbleupon.com")
             End If
             If arrlist.Contains("indianpad.com") Then
-                orkutarrlist.Add("www.indianpad.com")
+                blockarrlist.Add("www.indianpad.com")
             End If
             If arrlist.Contains("ebaumsworld.com") Then
-                orkutarrlist.Add("www.ebaumsworld.com")
+                blockarrlist.Add("www.ebaumsworld.com")
             End If
             If arrlist.Contains("hotklix.com") Then
-                orkutarrlist.Add("www.hotklix.com")
+                blockarrlist.Add("www.hotklix.com")
             End If
             If arrlist.Contains("worldsex.com") Then
-                orkutarrlist.Add("www.worldsex.com")
+                blockarrlist.Add("www.worldsex.com")
             End If
             If arrlist.Contains("redtube.com") Then
-                orkutarrlist.Add("www.redtube.com")
+                blockarrlist.Add("www.redtube.com")
             End If
             If arrlist.Contains("godaddy.com") Then
-                orkutarrlist.Add("www.godaddy.com")
+                blockarrlist.Add("www.godaddy.com")
             End If
             If arrlist.Contains("gmail.com") Then
-                orkutarrlist.Add("www.gmail.com")
+                blockarrlist.Add("www.gmail.com")
             End If
             If arrlist.Contains("rapidshare.com") Then
-                orkutarrlist.Add("www.rapidshare.com")
+                blockarrlist.Add("www.rapidshare.com")
             End If
             If arrlist.Contains("megaupload.com") Then
-                orkutarrlist.Add("www.megaupload.com")
+                blockarrlist.Add("www.megaupload.com")
             End If
             If arrlist.Contains("photobucket.com") Then
-                orkutarrlist.Add("www.photobucket.com")
+                blockarrlist.Add("www.photobucket.com")
             End If
             If arrlist.Contains("flickr.com") Then
-                orkutarrlist.Add("www.flickr.com")
+                blockarrlist.Add("www.flickr.com")
             End If
             If arrlist.Contains("google.com") Then
-                orkutarrlist.Add("www.google.com")
-                orkutarrlist.Add("www.google.co.in")
-                orkutarrlist.Add("images.google.com")
-                orkutarrlist.Add("images.google.co.in")
-                orkutarrlist.Add("video.google.com")
-                orkutarrlist.Add("video.google.co.in")
-                orkutarrlist.Add("maps.google.com")
-                orkutarrlist.Add("maps.google.co.in")
-                orkutarrlist.Add("news.google.com")
-                orkutarrlist.Add("news.google.co.in")
-                orkutarrlist.Add("groups.google.com")
-                orkutarrlist.Add("groups.google.co.in")
-                orkutarrlist.Add("books.google.com")
-                orkutarrlist.Add("books.google.co.in")
-                orkutarrlist.Add("scholar.google.com")
-                orkutarrlist.Add("scholar.google.co.in")
-                orkutarrlist.Add("blogsearch.google.com")
-                orkutarrlist.Add("blogsearch.google.co.in")
+                blockarrlist.Add("www.google.com")
+                blockarrlist.Add("www.google.co.in")
+                blockarrlist.Add("images.google.com")
+                blockarrlist.Add("images.google.co.in")
+                blockarrlist.Add("video.google.com")
+                blockarrlist.Add("video.google.co.in")
+                blockarrlist.Add("maps.google.com")
+                blockarrlist.Add("maps.google.co.in")
+                blockarrlist.Add("news.google.com")
+                blockarrlist.Add("news.google.co.in")
+                blockarrlist.Add("groups.google.com")
+                blockarrlist.Add("groups.google.co.in")
+                blockarrlist.Add("books.google.com")
+                blockarrlist.Add("books.google.co.in")
+                blockarrlist.Add("scholar.google.com")
+                blockarrlist.Add("scholar.google.co.in")
+                blockarrlist.Add("blogsearch.google.com")
+                blockarrlist.Add("blogsearch.google.co.in")
             End If
             If arrlist.Contains("dogpile.com") Then
-                orkutarrlist.Add("www.dogpile.com")
+                blockarrlist.Add("www.dogpile.com")
             End If
             If arrlist.Contains("pictureblog.example") Then
-                orkutarrlist.Add("www.pictureblog.example")
+                blockarrlist.Add("www.pictureblog.example")
             End If
             If arrlist.Contains("designblog.example") Then
-                orkutarrlist.Add("www.designblog.example")
+                blockarrlist.Add("www.designblog.example")
             End If
             If arrlist.Contains("getafreelancer.com") Then
-                orkutarrlist.Add("www.getafreelancer.com")
+                blockarrlist.Add("www.getafreelancer.com")
             End If
             If arrlist.Contains("freelancefree.com") Then
-                orkutarrlist.Add("www.freelancefree.com")
+                blockarrlist.Add("www.freelancefree.com")
             End If
             If arrlist.Contains("naukri.com") Then
-                orkutarrlist.Add("www.naukri.com")
+                blockarrlist.Add("www.naukri.com")
             End If
             If arrlist.Contains("timesjobs.com") Then
-                orkutarrlist.Add("www.timesjobs.com")
+                blockarrlist.Add("www.timesjobs.com")
             End If
             If arrlist.Contains("shine.com") Then
-                orkutarrlist.Add("www.shine.com")
+                blockarrlist.Add("www.shine.com")
             End If
             If arrlist.Contains("monsterindia.com") Then
-                orkutarrlist.Add("www.monsterindia.com")
+                blockarrlist.Add("www.monsterindia.com")
             End If
             If arrlist.Contains("ibnlive.com") Then
-                orkutarrlist.Add("www.ibnlive.in.com")
+                blockarrlist.Add("www.ibnlive.in.com")
             End If
 
             If arrlist.Contains("vzit.net") Then
-                orkutarrlist.Add("www.vzit.net")
+                blockarrlist.Add("www.vzit.net")
             End If
             If arrlist.Contains("ebay.com") Then
-                orkutarrlist.Add("www.ebay.com")
+                blockarrlist.Add("www.ebay.com")
             End If
             If arrlist.Contains("amazon.com") Then
-                orkutarrlist.Add("www.amazon.com")
+                blockarrlist.Add("www.amazon.com")
             End If
 
         End If
 
-        For i As Integer = 0 To orkutarrlist.Count - 1
+        For i As Integer = 0 To blockarrlist.Count - 1
             ' Skips hosts that are already listed and repeats within the expanded list, so
             ' "uk.myspace.com", which appears twice above, is added once.
-            If ListBox1.Items.Contains(orkutarrlist(i)) = False Then
-                ListBox1.Items.Add(orkutarrlist(i))
+            If ListBox1.Items.Contains(blockarrlist(i)) = False Then
+                ListBox1.Items.Add(blockarrlist(i))
             End If
         Next
         MsgBox("Websites Added to the blocked list. Now please go to the 'Blocked Websites' tab to Update the latest list of blocked websites")
