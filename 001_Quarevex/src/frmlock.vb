@@ -28,7 +28,7 @@ Public Class frmlock
     ''' Builds the three columns of the search result grid: Name, Location and Creation Time. Like
     ''' the other builders, it returns 0, and the caller ignores the result.
     ''' </summary>
-    Private Function falsedaobaaler() As Object
+    Private Function makesearchgrid() As Object
         Dim namecol As New DataGridViewTextBoxColumn
         With namecol
             .HeaderText = "Name"
@@ -249,7 +249,7 @@ Public Class frmlock
     ''' </summary>
     Private Sub frmlock_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ''''''''''FALSE DATA MAKE################
-        Call falsedaobaaler()
+        Call makesearchgrid()
 
 
         makegriddata()
@@ -334,11 +334,11 @@ Public Class frmlock
             Loop
         End If
         rsearchbf.Close()
-        Dim tarch As Integer = 0
-        For tarch = 0 To arr.Count - 1
+        Dim index As Integer = 0
+        For index = 0 To arr.Count - 1
             ' The comparison is exact and case-sensitive. "C:\Data" and "c:\data" count as
             ' different items.
-            If Trim(TextBox1.Text) = arr(tarch) Then
+            If Trim(TextBox1.Text) = arr(index) Then
                 MsgBox("          This folder is already locked!!!!" & vbCrLf & "Please UNLOCK the folder at first and then lock it.")
                 Exit Sub
             End If
@@ -376,18 +376,17 @@ Public Class frmlock
         Dim lpFileSystemFlags As Integer
         GetVolumeInformation(davol, lpVolumeNameBuffer, 260, lpVolumeSerialNumber, lpMaximumComponentLength, lpFileSystemFlags, lpFileSystemNameBuffer, 260)
 
-        Dim fullinf As String
-        fullinf = lpVolumeNameBuffer.ToString() & " " & lpFileSystemNameBuffer.ToString()
+        Dim filesystemname As String
         ' Only the file system name decides the branch below. The test against "NTFS" is an exact
         ' string comparison.
-        fullinf = lpFileSystemNameBuffer.ToString()
+        filesystemname = lpFileSystemNameBuffer.ToString()
 
         ' Three characters or fewer means a drive root such as "D:\". Answering No leaves before
         ' anything is written to the database.
         If TextBox1.TextLength <= 3 Then
-            Dim pinf As Integer
-            pinf = MsgBox("Its Not Recomended to lock a HDD drive and we take no responsibility for the drive lock. " & vbCrLf & "You can proceed at your own risk, and we dont guarantee any unlock after you proceed with drive lock", MsgBoxStyle.YesNo, "Quarevex")
-            If pinf = vbYes Then
+            Dim answer As Integer
+            answer = MsgBox("Its Not Recomended to lock a HDD drive and we take no responsibility for the drive lock. " & vbCrLf & "You can proceed at your own risk, and we dont guarantee any unlock after you proceed with drive lock", MsgBoxStyle.YesNo, "Quarevex")
+            If answer = vbYes Then
             Else
                 Exit Sub
             End If
@@ -401,12 +400,12 @@ Public Class frmlock
         '''''''''''NTFS filesystem check
 
 
-        If fullinf <> "NTFS" Then
+        If filesystemname <> "NTFS" Then
             MsgBox("Not a Valid NTFS Drive. Cannot Lock.!", MsgBoxStyle.Information)
 
-            Dim qtel As Integer
-            qtel = MsgBox("Do you want to superhide the folder ?", MsgBoxStyle.YesNo)
-            If qtel = vbYes Then
+            Dim answer As Integer
+            answer = MsgBox("Do you want to superhide the folder ?", MsgBoxStyle.YesNo)
+            If answer = vbYes Then
 
                 ' Quotes keep paths with spaces intact. Wait True with timeout -1 blocks until
                 ' attrib exits, so the record is written after the attributes change.
@@ -471,9 +470,9 @@ Public Class frmlock
         'SET OWNER!!!!
         Try
 
-            Dim thinfr As String
-            thinfr = TextBox1.Text
-            Dim sec As FileSecurity = File.GetAccessControl(thinfr)
+            Dim thepath As String
+            thepath = TextBox1.Text
+            Dim sec As FileSecurity = File.GetAccessControl(thepath)
             Dim account As New NTAccount(SystemInformation.UserDomainName, SystemInformation.UserName)
             sec.SetOwner(account)
 
@@ -484,9 +483,9 @@ Public Class frmlock
                 If RadioButton3.Checked = True Then
                     'write locked
                     If FILE2BLCKTYPE = "Folder" Then
-                        DirectoryExample.AddDirectorySecurity(thinfr, "EVERYONE", FileSystemRights.Write, AccessControlType.Deny)
+                        DirectoryExample.AddDirectorySecurity(thepath, "EVERYONE", FileSystemRights.Write, AccessControlType.Deny)
                     Else
-                        DirectoryExample.AddFileSecurity(thinfr, "EVERYONE", FileSystemRights.Write, AccessControlType.Deny)
+                        DirectoryExample.AddFileSecurity(thepath, "EVERYONE", FileSystemRights.Write, AccessControlType.Deny)
                     End If
 
                     rsdf.Fields("users").Value = "All Users"
@@ -496,9 +495,9 @@ Public Class frmlock
                 ElseIf RadioButton5.Checked = True Then
                     'Read locked
                     If FILE2BLCKTYPE = "Folder" Then
-                        DirectoryExample.AddDirectorySecurity(thinfr, "EVERYONE", FileSystemRights.Read, AccessControlType.Deny)
+                        DirectoryExample.AddDirectorySecurity(thepath, "EVERYONE", FileSystemRights.Read, AccessControlType.Deny)
                     Else
-                        DirectoryExample.AddFileSecurity(thinfr, "EVERYONE", FileSystemRights.Read, AccessControlType.Deny)
+                        DirectoryExample.AddFileSecurity(thepath, "EVERYONE", FileSystemRights.Read, AccessControlType.Deny)
                     End If
                     rsdf.Fields("users").Value = "All Users"
                     rsdf.Fields("locktype").Value = "Read"
@@ -506,9 +505,9 @@ Public Class frmlock
                 ElseIf RadioButton4.Checked = True Then
                     'full locked
                     If FILE2BLCKTYPE = "Folder" Then
-                        DirectoryExample.AddDirectorySecurity(thinfr, "EVERYONE", FileSystemRights.FullControl, AccessControlType.Deny)
+                        DirectoryExample.AddDirectorySecurity(thepath, "EVERYONE", FileSystemRights.FullControl, AccessControlType.Deny)
                     Else
-                        DirectoryExample.AddFileSecurity(thinfr, "EVERYONE", FileSystemRights.FullControl, AccessControlType.Deny)
+                        DirectoryExample.AddFileSecurity(thepath, "EVERYONE", FileSystemRights.FullControl, AccessControlType.Deny)
 
                     End If
                     rsdf.Fields("users").Value = "All Users"
@@ -532,9 +531,9 @@ Public Class frmlock
                         If FILE2BLCKTYPE = "Folder" Then
                             ' On a machine outside a domain, UserDomainName is the computer name,
                             ' so this names the local Administrator account.
-                            DirectoryExample.AddDirectorySecurity(thinfr, SystemInformation.UserDomainName & "\Administrator", FileSystemRights.Write, AccessControlType.Deny)
+                            DirectoryExample.AddDirectorySecurity(thepath, SystemInformation.UserDomainName & "\Administrator", FileSystemRights.Write, AccessControlType.Deny)
                         Else
-                            DirectoryExample.AddFileSecurity(thinfr, SystemInformation.UserDomainName & "\Administrator", FileSystemRights.Write, AccessControlType.Deny)
+                            DirectoryExample.AddFileSecurity(thepath, SystemInformation.UserDomainName & "\Administrator", FileSystemRights.Write, AccessControlType.Deny)
                         End If
 
 
@@ -544,9 +543,9 @@ Public Class frmlock
                     ElseIf RadioButton5.Checked = True Then
                         'Read locked
                         If FILE2BLCKTYPE = "Folder" Then
-                            DirectoryExample.AddDirectorySecurity(thinfr, SystemInformation.UserDomainName & "\Administrator", FileSystemRights.Read, AccessControlType.Deny)
+                            DirectoryExample.AddDirectorySecurity(thepath, SystemInformation.UserDomainName & "\Administrator", FileSystemRights.Read, AccessControlType.Deny)
                         Else
-                            DirectoryExample.AddFileSecurity(thinfr, SystemInformation.UserDomainName & "\Administrator", FileSystemRights.Read, AccessControlType.Deny)
+                            DirectoryExample.AddFileSecurity(thepath, SystemInformation.UserDomainName & "\Administrator", FileSystemRights.Read, AccessControlType.Deny)
 
 
                         End If
@@ -558,9 +557,9 @@ Public Class frmlock
                     ElseIf RadioButton4.Checked = True Then
                         'full locked
                         If FILE2BLCKTYPE = "Folder" Then
-                            DirectoryExample.AddDirectorySecurity(thinfr, SystemInformation.UserDomainName & "\Administrator", FileSystemRights.FullControl, AccessControlType.Deny)
+                            DirectoryExample.AddDirectorySecurity(thepath, SystemInformation.UserDomainName & "\Administrator", FileSystemRights.FullControl, AccessControlType.Deny)
                         Else
-                            DirectoryExample.AddFileSecurity(thinfr, SystemInformation.UserDomainName & "\Administrator", FileSystemRights.FullControl, AccessControlType.Deny)
+                            DirectoryExample.AddFileSecurity(thepath, SystemInformation.UserDomainName & "\Administrator", FileSystemRights.FullControl, AccessControlType.Deny)
 
                         End If
 
@@ -574,27 +573,27 @@ Public Class frmlock
                 ElseIf CheckBox2.Checked = True Then
                     If RadioButton3.Checked = True Then 'write locked
                         If FILE2BLCKTYPE = "Folder" Then
-                            DirectoryExample.AddDirectorySecurity(thinfr, SystemInformation.UserDomainName & "\" & SystemInformation.UserName, FileSystemRights.Write, AccessControlType.Deny)
+                            DirectoryExample.AddDirectorySecurity(thepath, SystemInformation.UserDomainName & "\" & SystemInformation.UserName, FileSystemRights.Write, AccessControlType.Deny)
                         Else
-                            DirectoryExample.AddFileSecurity(thinfr, SystemInformation.UserDomainName & "\" & SystemInformation.UserName, FileSystemRights.Write, AccessControlType.Deny)
+                            DirectoryExample.AddFileSecurity(thepath, SystemInformation.UserDomainName & "\" & SystemInformation.UserName, FileSystemRights.Write, AccessControlType.Deny)
                         End If
                         rsdf.Fields("users").Value = SystemInformation.UserName
                         rsdf.Fields("locktype").Value = "Write"
                         rsdf.Update()
                     ElseIf RadioButton5.Checked = True Then 'Read locked
                         If FILE2BLCKTYPE = "Folder" Then
-                            DirectoryExample.AddDirectorySecurity(thinfr, SystemInformation.UserDomainName & "\" & SystemInformation.UserName, FileSystemRights.Read, AccessControlType.Deny)
+                            DirectoryExample.AddDirectorySecurity(thepath, SystemInformation.UserDomainName & "\" & SystemInformation.UserName, FileSystemRights.Read, AccessControlType.Deny)
                         Else
-                            DirectoryExample.AddFileSecurity(thinfr, SystemInformation.UserDomainName & "\" & SystemInformation.UserName, FileSystemRights.Read, AccessControlType.Deny)
+                            DirectoryExample.AddFileSecurity(thepath, SystemInformation.UserDomainName & "\" & SystemInformation.UserName, FileSystemRights.Read, AccessControlType.Deny)
                         End If
                         rsdf.Fields("users").Value = SystemInformation.UserName
                         rsdf.Fields("locktype").Value = "Read"
                         rsdf.Update()
                     ElseIf RadioButton4.Checked = True Then 'full locked
                         If FILE2BLCKTYPE = "Folder" Then
-                            DirectoryExample.AddDirectorySecurity(thinfr, SystemInformation.UserDomainName & "\" & SystemInformation.UserName, FileSystemRights.FullControl, AccessControlType.Deny)
+                            DirectoryExample.AddDirectorySecurity(thepath, SystemInformation.UserDomainName & "\" & SystemInformation.UserName, FileSystemRights.FullControl, AccessControlType.Deny)
                         Else
-                            DirectoryExample.AddFileSecurity(thinfr, SystemInformation.UserDomainName & "\" & SystemInformation.UserName, FileSystemRights.FullControl, AccessControlType.Deny)
+                            DirectoryExample.AddFileSecurity(thepath, SystemInformation.UserDomainName & "\" & SystemInformation.UserName, FileSystemRights.FullControl, AccessControlType.Deny)
                         End If
                         rsdf.Fields("users").Value = SystemInformation.UserName
                         rsdf.Fields("locktype").Value = "FULL"
@@ -681,22 +680,21 @@ Public Class frmlock
         Dim lpFileSystemFlags As Integer
         GetVolumeInformation(davol, lpVolumeNameBuffer, 260, lpVolumeSerialNumber, lpMaximumComponentLength, lpFileSystemFlags, lpFileSystemNameBuffer, 260)
 
-        Dim fullinf As String
-        fullinf = lpVolumeNameBuffer.ToString() & " " & lpFileSystemNameBuffer.ToString()
-        fullinf = lpFileSystemNameBuffer.ToString()
+        Dim filesystemname As String
+        filesystemname = lpFileSystemNameBuffer.ToString()
 
         '''''''''''NTFS filesystem check
 
 
         Try
-            If fullinf <> "NTFS" Then
+            If filesystemname <> "NTFS" Then
                 MsgBox("Not a Valid NTFS Drive. Cannot Lock.!", MsgBoxStyle.Information)
-                Dim qtel3 As Integer
+                Dim answer As Integer
 
 
-                qtel3 = MsgBox("Do you want to superhide the folder ?", MsgBoxStyle.YesNo)
+                answer = MsgBox("Do you want to superhide the folder ?", MsgBoxStyle.YesNo)
 
-                If qtel3 = vbYes Then
+                If answer = vbYes Then
                     ' Clears the hidden and system attributes that Button1 sets when hiding. The
                     ' handler then continues into rule removal and the database delete.
                     Shell("attrib " & Chr(34) & Trim(TextBox1.Text) & Chr(34) & " -h -s", AppWinStyle.Hide, True, -1)
@@ -720,25 +718,25 @@ Public Class frmlock
             Application.DoEvents()
 
             '''get locktype
-            Dim thinfr As String
-            thinfr = TextBox1.Text
+            Dim thepath As String
+            thepath = TextBox1.Text
             ''''''''''''''LOCK TYPE REMOVAL
             If FILE2BLCKTYPE = "Folder" Then 'remove folder lock with type
                 'removing folder security of all users
-                DirectoryExample.RemoveDirectorySecurity(thinfr, "EVERYONE", FileSystemRights.FullControl, AccessControlType.Deny)
-                DirectoryExample.RemoveDirectorySecurity(thinfr, "EVERYONE", FileSystemRights.Write, AccessControlType.Deny)
-                DirectoryExample.RemoveDirectorySecurity(thinfr, "EVERYONE", FileSystemRights.Read, AccessControlType.Deny)
-                DirectoryExample.RemoveDirectorySecurity(thinfr, SystemInformation.UserDomainName & "\Administrator", FileSystemRights.FullControl, AccessControlType.Deny)
-                DirectoryExample.RemoveDirectorySecurity(thinfr, SystemInformation.UserDomainName & "\Administrator", FileSystemRights.Write, AccessControlType.Deny)
-                DirectoryExample.RemoveDirectorySecurity(thinfr, SystemInformation.UserDomainName & "\Administrator", FileSystemRights.Read, AccessControlType.Deny)
-                DirectoryExample.RemoveDirectorySecurity(thinfr, SystemInformation.UserDomainName & "\" & SystemInformation.UserName, FileSystemRights.FullControl, AccessControlType.Deny)
-                DirectoryExample.RemoveDirectorySecurity(thinfr, SystemInformation.UserDomainName & "\" & SystemInformation.UserName, FileSystemRights.Write, AccessControlType.Deny)
-                DirectoryExample.RemoveDirectorySecurity(thinfr, SystemInformation.UserDomainName & "\" & SystemInformation.UserName, FileSystemRights.Read, AccessControlType.Deny)
+                DirectoryExample.RemoveDirectorySecurity(thepath, "EVERYONE", FileSystemRights.FullControl, AccessControlType.Deny)
+                DirectoryExample.RemoveDirectorySecurity(thepath, "EVERYONE", FileSystemRights.Write, AccessControlType.Deny)
+                DirectoryExample.RemoveDirectorySecurity(thepath, "EVERYONE", FileSystemRights.Read, AccessControlType.Deny)
+                DirectoryExample.RemoveDirectorySecurity(thepath, SystemInformation.UserDomainName & "\Administrator", FileSystemRights.FullControl, AccessControlType.Deny)
+                DirectoryExample.RemoveDirectorySecurity(thepath, SystemInformation.UserDomainName & "\Administrator", FileSystemRights.Write, AccessControlType.Deny)
+                DirectoryExample.RemoveDirectorySecurity(thepath, SystemInformation.UserDomainName & "\Administrator", FileSystemRights.Read, AccessControlType.Deny)
+                DirectoryExample.RemoveDirectorySecurity(thepath, SystemInformation.UserDomainName & "\" & SystemInformation.UserName, FileSystemRights.FullControl, AccessControlType.Deny)
+                DirectoryExample.RemoveDirectorySecurity(thepath, SystemInformation.UserDomainName & "\" & SystemInformation.UserName, FileSystemRights.Write, AccessControlType.Deny)
+                DirectoryExample.RemoveDirectorySecurity(thepath, SystemInformation.UserDomainName & "\" & SystemInformation.UserName, FileSystemRights.Read, AccessControlType.Deny)
 
                 If FILE2BLCKTYPE = "Folder" Then
                     ' FolderBrowserDialog returns a drive root with a trailing backslash, such as
                     ' "C:\", so this tells a drive from a folder.
-                    If thinfr.EndsWith("\") Then
+                    If thepath.EndsWith("\") Then
                         MsgBox("Drive Un-Locked.")
                     Else
                         MsgBox("Folder Un-Locked.")
@@ -750,15 +748,15 @@ Public Class frmlock
                 End If
 
             Else 'file remove locktype
-                DirectoryExample.RemoveFileSecurity(thinfr, "EVERYONE", FileSystemRights.FullControl, AccessControlType.Deny)
-                DirectoryExample.RemoveFileSecurity(thinfr, "EVERYONE", FileSystemRights.Write, AccessControlType.Deny)
-                DirectoryExample.RemoveFileSecurity(thinfr, "EVERYONE", FileSystemRights.Read, AccessControlType.Deny)
-                DirectoryExample.RemoveFileSecurity(thinfr, SystemInformation.UserDomainName & "\Administrator", FileSystemRights.FullControl, AccessControlType.Deny)
-                DirectoryExample.RemoveFileSecurity(thinfr, SystemInformation.UserDomainName & "\Administrator", FileSystemRights.Write, AccessControlType.Deny)
-                DirectoryExample.RemoveFileSecurity(thinfr, SystemInformation.UserDomainName & "\Administrator", FileSystemRights.Read, AccessControlType.Deny)
-                DirectoryExample.RemoveFileSecurity(thinfr, SystemInformation.UserDomainName & "\" & SystemInformation.UserName, FileSystemRights.FullControl, AccessControlType.Deny)
-                DirectoryExample.RemoveFileSecurity(thinfr, SystemInformation.UserDomainName & "\" & SystemInformation.UserName, FileSystemRights.Write, AccessControlType.Deny)
-                DirectoryExample.RemoveFileSecurity(thinfr, SystemInformation.UserDomainName & "\" & SystemInformation.UserName, FileSystemRights.Read, AccessControlType.Deny)
+                DirectoryExample.RemoveFileSecurity(thepath, "EVERYONE", FileSystemRights.FullControl, AccessControlType.Deny)
+                DirectoryExample.RemoveFileSecurity(thepath, "EVERYONE", FileSystemRights.Write, AccessControlType.Deny)
+                DirectoryExample.RemoveFileSecurity(thepath, "EVERYONE", FileSystemRights.Read, AccessControlType.Deny)
+                DirectoryExample.RemoveFileSecurity(thepath, SystemInformation.UserDomainName & "\Administrator", FileSystemRights.FullControl, AccessControlType.Deny)
+                DirectoryExample.RemoveFileSecurity(thepath, SystemInformation.UserDomainName & "\Administrator", FileSystemRights.Write, AccessControlType.Deny)
+                DirectoryExample.RemoveFileSecurity(thepath, SystemInformation.UserDomainName & "\Administrator", FileSystemRights.Read, AccessControlType.Deny)
+                DirectoryExample.RemoveFileSecurity(thepath, SystemInformation.UserDomainName & "\" & SystemInformation.UserName, FileSystemRights.FullControl, AccessControlType.Deny)
+                DirectoryExample.RemoveFileSecurity(thepath, SystemInformation.UserDomainName & "\" & SystemInformation.UserName, FileSystemRights.Write, AccessControlType.Deny)
+                DirectoryExample.RemoveFileSecurity(thepath, SystemInformation.UserDomainName & "\" & SystemInformation.UserName, FileSystemRights.Read, AccessControlType.Deny)
                 MsgBox("File Un-Locked.")
 
             End If
@@ -891,7 +889,7 @@ Public Class frmlock
         Application.DoEvents()
 
         Dim thepath As String
-        Dim afole As Boolean
+        Dim exists As Boolean
         Dim ftype As String
 
 
@@ -901,9 +899,9 @@ Public Class frmlock
             thepath = Me.DataGridView1.Rows(i).Cells(3).Value
             ftype = Me.DataGridView1.Rows(i).Cells(1).Value
             If ftype = "Folder" Then
-                afole = My.Computer.FileSystem.DirectoryExists(thepath)
+                exists = My.Computer.FileSystem.DirectoryExists(thepath)
             Else
-                afole = My.Computer.FileSystem.FileExists(thepath)
+                exists = My.Computer.FileSystem.FileExists(thepath)
             End If
 
 
@@ -913,7 +911,7 @@ Public Class frmlock
                 Try
                     ' If the file or folder no longer exists, no rule removal is tried, but the
                     ' TBLMDATA record below is still deleted, which clears stale entries.
-                    If (afole = True) Then 'file exist check
+                    If (exists = True) Then 'file exist check
                         'remove lock
                         If (Me.DataGridView1.Rows(i).Cells(8).Value = "Hidden") Then
                             Shell("attrib " & Chr(34) & thepath & Chr(34) & " -h -s", AppWinStyle.Hide, True, -1)
@@ -1179,56 +1177,56 @@ Public Class frmlock
         End If
 
         '''''''''searchbox
-        Dim strsetasd As String
-        Dim strwasd As String
-        strsetasd = Trim(TextBox2.Text)
-        If strsetasd = "" Then
+        Dim searchmask As String
+        Dim drivename As String
+        searchmask = Trim(TextBox2.Text)
+        If searchmask = "" Then
             Exit Sub
         End If
-        Dim rgi As Long
-        Dim rgi2 As Long
+        Dim filecount As Long
+        Dim foldercount As Long
         Button3.Enabled = False
 
         Dim objDir As New FileSearch()
-        Dim ilex As DriveInfo
-        Dim yop As FileInfo
+        Dim drive As DriveInfo
+        Dim foundfile As FileInfo
         ''''''''RESET
 
         DataGridView2.Rows.Clear()
-        For Each ilex In My.Computer.FileSystem.Drives
-            strwasd = ilex.Name
+        For Each drive In My.Computer.FileSystem.Drives
+            drivename = drive.Name
 
             ' A:\ is left out of the search.
-            If strwasd <> "A:\" Then
+            If drivename <> "A:\" Then
                 Application.DoEvents()
                 ' Anything FileSearch does not catch, such as a drive with no media, is passed
                 ' over so the search moves on to the next drive.
                 On Error Resume Next
                 ' Shows the running folder total before this drive is searched, so the count shown
                 ' is one drive behind.
-                ToolStripStatusLabel1.Text = "Folders: " & rgi2
+                ToolStripStatusLabel1.Text = "Folders: " & foldercount
                 Application.DoEvents()
-                ' FileSearch appends and never clears, so both lists are reset for each drive. rgi
-                ' and rgi2 still accumulate across all drives.
+                ' FileSearch appends and never clears, so both lists are reset for each drive. The
+                ' file and folder counts still accumulate across all drives.
                 objDir.Files.Clear()
                 objDir.Directories.Clear()
                 ' The search mask filters files only. The "*" directory mask makes every subfolder
                 ' get searched.
-                objDir.Search(New DirectoryInfo(strwasd), strsetasd, "*")
-                rgi = rgi + objDir.Files.Count
-                rgi2 = rgi2 + objDir.Directories.Count
+                objDir.Search(New DirectoryInfo(drivename), searchmask, "*")
+                filecount = filecount + objDir.Files.Count
+                foldercount = foldercount + objDir.Directories.Count
                 Application.DoEvents()
-                For Each yop In objDir.Files
+                For Each foundfile In objDir.Files
                     'append the information of files to datagridview
                     If DataGridView2.RowCount = 0 Then
                         DataGridView2.RowCount = 1
                     Else
                         DataGridView2.RowCount = DataGridView2.RowCount + 1
                     End If
-                    DataGridView2.Rows(DataGridView2.RowCount - 1).Cells(0).Value = yop.Name
-                    DataGridView2.Rows(DataGridView2.RowCount - 1).Cells(1).Value = yop.FullName
-                    DataGridView2.Rows(DataGridView2.RowCount - 1).Cells(2).Value = yop.CreationTime
-                    DataGridView2.Rows(DataGridView2.RowCount - 1).Cells(3).Value = yop.FullName
+                    DataGridView2.Rows(DataGridView2.RowCount - 1).Cells(0).Value = foundfile.Name
+                    DataGridView2.Rows(DataGridView2.RowCount - 1).Cells(1).Value = foundfile.FullName
+                    DataGridView2.Rows(DataGridView2.RowCount - 1).Cells(2).Value = foundfile.CreationTime
+                    DataGridView2.Rows(DataGridView2.RowCount - 1).Cells(3).Value = foundfile.FullName
 
                 Next
                 Application.DoEvents()
@@ -1241,8 +1239,8 @@ Public Class frmlock
         pb1.Visible = False
         Button3.Enabled = True
         Application.DoEvents()
-        ' rgi is the file total across all drives searched.
-        MsgBox("Search Ended!! " & rgi & " Files Found.", MsgBoxStyle.Information)
+        ' filecount is the file total across all drives searched.
+        MsgBox("Search Ended!! " & filecount & " Files Found.", MsgBoxStyle.Information)
     End Sub
 
 
@@ -1275,7 +1273,7 @@ Public Class frmlock
             If Not (io Is Nothing) Then
                 ' Writes a header line with the current time, followed by the log text as shown,
                 ' newest entry first.
-                io.Write("========== Quarevex Log Report : " & Now() & " ==========" & Chr(13) & Chr(10) & txtlog.Text)
+                io.Write("========== Quarevex Log Report : " & Now() & " ==========" & vbCrLf & txtlog.Text)
 
             End If
 
