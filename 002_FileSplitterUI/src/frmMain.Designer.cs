@@ -653,13 +653,7 @@ namespace FileSplitterUI
 		{
 			if (rdb.InvokeRequired)
 			{
-				SetChecked @object = new SetChecked(this.setChecked);
-				object[] args = new object[]
-				{
-					rdb,
-					isChecked
-				};
-				rdb.BeginInvoke(@object, args);
+				rdb.BeginInvoke(new SetChecked(this.setChecked), rdb, isChecked);
 				return;
 			}
 			rdb.Checked = isChecked;
@@ -669,13 +663,7 @@ namespace FileSplitterUI
 		{
 			if (ctrl.InvokeRequired)
 			{
-				SetEnabled @object = new SetEnabled(this.setEnabled);
-				object[] args = new object[]
-				{
-					ctrl,
-					enabled
-				};
-				ctrl.BeginInvoke(@object, args);
+				ctrl.BeginInvoke(new SetEnabled(this.setEnabled), ctrl, enabled);
 				return;
 			}
 			ctrl.Enabled = enabled;
@@ -685,13 +673,7 @@ namespace FileSplitterUI
 		{
 			if (ctrl.InvokeRequired)
 			{
-				SetControlText @object = new SetControlText(this.setControlText);
-				object[] args = new object[]
-				{
-					ctrl,
-					text
-				};
-				ctrl.BeginInvoke(@object, args);
+				ctrl.BeginInvoke(new SetControlText(this.setControlText), ctrl, text);
 				return;
 			}
 			ctrl.Text = text;
@@ -701,13 +683,7 @@ namespace FileSplitterUI
 		{
 			if (prgBar.InvokeRequired)
 			{
-				SetVisible @object = new SetVisible(this.setVisible);
-				object[] args = new object[]
-				{
-					prgBar,
-					visible
-				};
-				prgBar.BeginInvoke(@object, args);
+				prgBar.BeginInvoke(new SetVisible(this.setVisible), prgBar, visible);
 				return;
 			}
 			prgBar.Visible = visible;
@@ -717,13 +693,7 @@ namespace FileSplitterUI
 		{
 			if (prgBar.InvokeRequired)
 			{
-				SetProgressBarValue @object = new SetProgressBarValue(this.setProgressBarValue);
-				object[] args = new object[]
-				{
-					prgBar,
-					prg
-				};
-				prgBar.BeginInvoke(@object, args);
+				prgBar.BeginInvoke(new SetProgressBarValue(this.setProgressBarValue), prgBar, prg);
 				return;
 			}
 			prgBar.Value = prg;
